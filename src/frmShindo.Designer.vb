@@ -1,0 +1,592 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmShindo
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    'Windows フォーム デザイナーを使用して変更できます。  
+    'コード エディターを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmShindo))
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
+        Me.MenuItem_Gamen = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_All = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_Big = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_Small = New System.Windows.Forms.ToolStripMenuItem
+        Me.計算CToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_Cal_Spc = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_Cal_Tim = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripButton2 = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripButton3 = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
+        Me.ToolStripButton4 = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripButton5 = New System.Windows.Forms.ToolStripButton
+        Me.Tab_C006 = New System.Windows.Forms.TabControl
+        Me.Tab_P000 = New System.Windows.Forms.TabPage
+        Me.Bt_OK = New System.Windows.Forms.Button
+        Me.Btn_gm00 = New System.Windows.Forms.Button
+        Me.Btn_gm01 = New System.Windows.Forms.Button
+        Me.Bt_Cancel = New System.Windows.Forms.Button
+        Me.GroupBox60 = New System.Windows.Forms.GroupBox
+        Me.Lbl_gm11 = New System.Windows.Forms.Label
+        Me.Lbl_gm10 = New System.Windows.Forms.Label
+        Me.Lbl_gm09 = New System.Windows.Forms.Label
+        Me.Lbl_gm08 = New System.Windows.Forms.Label
+        Me.Txt_gm06 = New System.Windows.Forms.TextBox
+        Me.Txt_gm05 = New System.Windows.Forms.TextBox
+        Me.Txt_gm04 = New System.Windows.Forms.TextBox
+        Me.Txt_gm03 = New System.Windows.Forms.TextBox
+        Me.Txt_gm02 = New System.Windows.Forms.TextBox
+        Me.Lbl_gm07 = New System.Windows.Forms.Label
+        Me.Lbl_gm06 = New System.Windows.Forms.Label
+        Me.Lbl_gm05 = New System.Windows.Forms.Label
+        Me.Lbl_gm04 = New System.Windows.Forms.Label
+        Me.Lbl_gm03 = New System.Windows.Forms.Label
+        Me.Btn_gm03 = New System.Windows.Forms.Button
+        Me.Btn_gm02 = New System.Windows.Forms.Button
+        Me.Cmb_gm = New System.Windows.Forms.ComboBox
+        Me.GroupBox59 = New System.Windows.Forms.GroupBox
+        Me.Lbl_gm02 = New System.Windows.Forms.Label
+        Me.Txt_gm01 = New System.Windows.Forms.TextBox
+        Me.Lbl_gm01 = New System.Windows.Forms.Label
+        Me.Txt_gm00 = New System.Windows.Forms.TextBox
+        Me.Lbl_gm00 = New System.Windows.Forms.Label
+        Me.Pic_gm = New System.Windows.Forms.PictureBox
+        Me.Sb_V_gm = New System.Windows.Forms.VScrollBar
+        Me.Sb_H_gm = New System.Windows.Forms.HScrollBar
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
+        Me.MenuStrip1.SuspendLayout()
+        Me.ToolStrip1.SuspendLayout()
+        Me.Tab_C006.SuspendLayout()
+        Me.Tab_P000.SuspendLayout()
+        Me.GroupBox60.SuspendLayout()
+        Me.GroupBox59.SuspendLayout()
+        CType(Me.Pic_gm, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem_Gamen, Me.計算CToolStripMenuItem})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(792, 26)
+        Me.MenuStrip1.TabIndex = 0
+        Me.MenuStrip1.Text = "MenuStrip1"
+        '
+        'MenuItem_Gamen
+        '
+        Me.MenuItem_Gamen.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem_All, Me.MenuItem_Big, Me.MenuItem_Small})
+        Me.MenuItem_Gamen.Name = "MenuItem_Gamen"
+        Me.MenuItem_Gamen.Size = New System.Drawing.Size(62, 22)
+        Me.MenuItem_Gamen.Text = "表示(&V)"
+        '
+        'MenuItem_All
+        '
+        Me.MenuItem_All.Name = "MenuItem_All"
+        Me.MenuItem_All.Size = New System.Drawing.Size(142, 22)
+        Me.MenuItem_All.Text = "全体表示(&A)"
+        '
+        'MenuItem_Big
+        '
+        Me.MenuItem_Big.Name = "MenuItem_Big"
+        Me.MenuItem_Big.Size = New System.Drawing.Size(142, 22)
+        Me.MenuItem_Big.Text = "拡大(&B)"
+        '
+        'MenuItem_Small
+        '
+        Me.MenuItem_Small.Name = "MenuItem_Small"
+        Me.MenuItem_Small.Size = New System.Drawing.Size(142, 22)
+        Me.MenuItem_Small.Text = "縮小(&S)"
+        '
+        '計算CToolStripMenuItem
+        '
+        Me.計算CToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem_Cal_Spc, Me.MenuItem_Cal_Tim})
+        Me.計算CToolStripMenuItem.Name = "計算CToolStripMenuItem"
+        Me.計算CToolStripMenuItem.Size = New System.Drawing.Size(62, 22)
+        Me.計算CToolStripMenuItem.Text = "計算(&C)"
+        '
+        'MenuItem_Cal_Spc
+        '
+        Me.MenuItem_Cal_Spc.Name = "MenuItem_Cal_Spc"
+        Me.MenuItem_Cal_Spc.Size = New System.Drawing.Size(178, 22)
+        Me.MenuItem_Cal_Spc.Text = "応答スペクトル(&S)"
+        '
+        'MenuItem_Cal_Tim
+        '
+        Me.MenuItem_Cal_Tim.Name = "MenuItem_Cal_Tim"
+        Me.MenuItem_Cal_Tim.Size = New System.Drawing.Size(178, 22)
+        Me.MenuItem_Cal_Tim.Text = "固有周期(&T)"
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.ToolStripButton2, Me.ToolStripButton3, Me.ToolStripSeparator1, Me.ToolStripButton4, Me.ToolStripButton5})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 26)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(792, 25)
+        Me.ToolStrip1.TabIndex = 1
+        Me.ToolStrip1.Text = "ToolStrip1"
+        '
+        'ToolStripButton1
+        '
+        Me.ToolStripButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton1.Image = CType(resources.GetObject("ToolStripButton1.Image"), System.Drawing.Image)
+        Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton1.Name = "ToolStripButton1"
+        Me.ToolStripButton1.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripButton1.Text = "全体表示"
+        '
+        'ToolStripButton2
+        '
+        Me.ToolStripButton2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton2.Image = CType(resources.GetObject("ToolStripButton2.Image"), System.Drawing.Image)
+        Me.ToolStripButton2.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton2.Name = "ToolStripButton2"
+        Me.ToolStripButton2.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripButton2.Text = "拡大"
+        '
+        'ToolStripButton3
+        '
+        Me.ToolStripButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton3.Image = CType(resources.GetObject("ToolStripButton3.Image"), System.Drawing.Image)
+        Me.ToolStripButton3.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton3.Name = "ToolStripButton3"
+        Me.ToolStripButton3.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripButton3.Text = "縮小"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripButton4
+        '
+        Me.ToolStripButton4.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton4.Image = CType(resources.GetObject("ToolStripButton4.Image"), System.Drawing.Image)
+        Me.ToolStripButton4.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton4.Name = "ToolStripButton4"
+        Me.ToolStripButton4.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripButton4.Text = "応答スペクトルの算定"
+        '
+        'ToolStripButton5
+        '
+        Me.ToolStripButton5.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton5.Image = CType(resources.GetObject("ToolStripButton5.Image"), System.Drawing.Image)
+        Me.ToolStripButton5.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton5.Name = "ToolStripButton5"
+        Me.ToolStripButton5.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripButton5.Text = "固有周期の算定"
+        '
+        'Tab_C006
+        '
+        Me.Tab_C006.Controls.Add(Me.Tab_P000)
+        Me.Tab_C006.ItemSize = New System.Drawing.Size(155, 20)
+        Me.Tab_C006.Location = New System.Drawing.Point(5, 52)
+        Me.Tab_C006.Name = "Tab_C006"
+        Me.Tab_C006.SelectedIndex = 0
+        Me.Tab_C006.Size = New System.Drawing.Size(781, 494)
+        Me.Tab_C006.SizeMode = System.Windows.Forms.TabSizeMode.Fixed
+        Me.Tab_C006.TabIndex = 9
+        '
+        'Tab_P000
+        '
+        Me.Tab_P000.Controls.Add(Me.Bt_OK)
+        Me.Tab_P000.Controls.Add(Me.Btn_gm00)
+        Me.Tab_P000.Controls.Add(Me.Btn_gm01)
+        Me.Tab_P000.Controls.Add(Me.Bt_Cancel)
+        Me.Tab_P000.Controls.Add(Me.GroupBox60)
+        Me.Tab_P000.Controls.Add(Me.GroupBox59)
+        Me.Tab_P000.Controls.Add(Me.Pic_gm)
+        Me.Tab_P000.Controls.Add(Me.Sb_V_gm)
+        Me.Tab_P000.Controls.Add(Me.Sb_H_gm)
+        Me.Tab_P000.Location = New System.Drawing.Point(4, 24)
+        Me.Tab_P000.Name = "Tab_P000"
+        Me.Tab_P000.Padding = New System.Windows.Forms.Padding(3)
+        Me.Tab_P000.Size = New System.Drawing.Size(773, 466)
+        Me.Tab_P000.TabIndex = 0
+        Me.Tab_P000.Text = "設計震度の算定"
+        Me.Tab_P000.UseVisualStyleBackColor = True
+        '
+        'Bt_OK
+        '
+        Me.Bt_OK.Location = New System.Drawing.Point(587, 431)
+        Me.Bt_OK.Name = "Bt_OK"
+        Me.Bt_OK.Size = New System.Drawing.Size(90, 24)
+        Me.Bt_OK.TabIndex = 21
+        Me.Bt_OK.Text = "OK"
+        Me.Bt_OK.UseVisualStyleBackColor = True
+        '
+        'Btn_gm00
+        '
+        Me.Btn_gm00.Location = New System.Drawing.Point(521, 67)
+        Me.Btn_gm00.Name = "Btn_gm00"
+        Me.Btn_gm00.Size = New System.Drawing.Size(242, 30)
+        Me.Btn_gm00.TabIndex = 3
+        Me.Btn_gm00.Text = "応答スペクトルの算定"
+        Me.Btn_gm00.UseVisualStyleBackColor = True
+        '
+        'Btn_gm01
+        '
+        Me.Btn_gm01.Location = New System.Drawing.Point(521, 96)
+        Me.Btn_gm01.Name = "Btn_gm01"
+        Me.Btn_gm01.Size = New System.Drawing.Size(242, 30)
+        Me.Btn_gm01.TabIndex = 4
+        Me.Btn_gm01.Text = "固有周期の算定"
+        Me.Btn_gm01.UseVisualStyleBackColor = True
+        '
+        'Bt_Cancel
+        '
+        Me.Bt_Cancel.Location = New System.Drawing.Point(677, 431)
+        Me.Bt_Cancel.Name = "Bt_Cancel"
+        Me.Bt_Cancel.Size = New System.Drawing.Size(90, 24)
+        Me.Bt_Cancel.TabIndex = 22
+        Me.Bt_Cancel.Text = "キャンセル"
+        Me.Bt_Cancel.UseVisualStyleBackColor = True
+        '
+        'GroupBox60
+        '
+        Me.GroupBox60.Controls.Add(Me.Lbl_gm11)
+        Me.GroupBox60.Controls.Add(Me.Lbl_gm10)
+        Me.GroupBox60.Controls.Add(Me.Lbl_gm09)
+        Me.GroupBox60.Controls.Add(Me.Lbl_gm08)
+        Me.GroupBox60.Controls.Add(Me.Txt_gm06)
+        Me.GroupBox60.Controls.Add(Me.Txt_gm05)
+        Me.GroupBox60.Controls.Add(Me.Txt_gm04)
+        Me.GroupBox60.Controls.Add(Me.Txt_gm03)
+        Me.GroupBox60.Controls.Add(Me.Txt_gm02)
+        Me.GroupBox60.Controls.Add(Me.Lbl_gm07)
+        Me.GroupBox60.Controls.Add(Me.Lbl_gm06)
+        Me.GroupBox60.Controls.Add(Me.Lbl_gm05)
+        Me.GroupBox60.Controls.Add(Me.Lbl_gm04)
+        Me.GroupBox60.Controls.Add(Me.Lbl_gm03)
+        Me.GroupBox60.Controls.Add(Me.Btn_gm03)
+        Me.GroupBox60.Controls.Add(Me.Btn_gm02)
+        Me.GroupBox60.Controls.Add(Me.Cmb_gm)
+        Me.GroupBox60.Location = New System.Drawing.Point(521, 124)
+        Me.GroupBox60.Name = "GroupBox60"
+        Me.GroupBox60.Size = New System.Drawing.Size(242, 153)
+        Me.GroupBox60.TabIndex = 3
+        Me.GroupBox60.TabStop = False
+        '
+        'Lbl_gm11
+        '
+        Me.Lbl_gm11.AutoSize = True
+        Me.Lbl_gm11.Location = New System.Drawing.Point(133, 109)
+        Me.Lbl_gm11.Name = "Lbl_gm11"
+        Me.Lbl_gm11.Size = New System.Drawing.Size(28, 12)
+        Me.Lbl_gm11.TabIndex = 19
+        Me.Lbl_gm11.Text = "(gal)"
+        '
+        'Lbl_gm10
+        '
+        Me.Lbl_gm10.AutoSize = True
+        Me.Lbl_gm10.Location = New System.Drawing.Point(142, 88)
+        Me.Lbl_gm10.Name = "Lbl_gm10"
+        Me.Lbl_gm10.Size = New System.Drawing.Size(19, 12)
+        Me.Lbl_gm10.TabIndex = 18
+        Me.Lbl_gm10.Text = "(s)"
+        '
+        'Lbl_gm09
+        '
+        Me.Lbl_gm09.AutoSize = True
+        Me.Lbl_gm09.Location = New System.Drawing.Point(119, 67)
+        Me.Lbl_gm09.Name = "Lbl_gm09"
+        Me.Lbl_gm09.Size = New System.Drawing.Size(42, 12)
+        Me.Lbl_gm09.TabIndex = 17
+        Me.Lbl_gm09.Text = "(kN/m)"
+        '
+        'Lbl_gm08
+        '
+        Me.Lbl_gm08.AutoSize = True
+        Me.Lbl_gm08.Location = New System.Drawing.Point(134, 46)
+        Me.Lbl_gm08.Name = "Lbl_gm08"
+        Me.Lbl_gm08.Size = New System.Drawing.Size(27, 12)
+        Me.Lbl_gm08.TabIndex = 16
+        Me.Lbl_gm08.Text = "(kN)"
+        '
+        'Txt_gm06
+        '
+        Me.Txt_gm06.Location = New System.Drawing.Point(167, 127)
+        Me.Txt_gm06.Name = "Txt_gm06"
+        Me.Txt_gm06.Size = New System.Drawing.Size(69, 19)
+        Me.Txt_gm06.TabIndex = 15
+        '
+        'Txt_gm05
+        '
+        Me.Txt_gm05.Location = New System.Drawing.Point(167, 106)
+        Me.Txt_gm05.Name = "Txt_gm05"
+        Me.Txt_gm05.Size = New System.Drawing.Size(69, 19)
+        Me.Txt_gm05.TabIndex = 14
+        '
+        'Txt_gm04
+        '
+        Me.Txt_gm04.Location = New System.Drawing.Point(167, 85)
+        Me.Txt_gm04.Name = "Txt_gm04"
+        Me.Txt_gm04.Size = New System.Drawing.Size(69, 19)
+        Me.Txt_gm04.TabIndex = 13
+        '
+        'Txt_gm03
+        '
+        Me.Txt_gm03.Location = New System.Drawing.Point(167, 64)
+        Me.Txt_gm03.Name = "Txt_gm03"
+        Me.Txt_gm03.Size = New System.Drawing.Size(69, 19)
+        Me.Txt_gm03.TabIndex = 12
+        '
+        'Txt_gm02
+        '
+        Me.Txt_gm02.Location = New System.Drawing.Point(167, 43)
+        Me.Txt_gm02.Name = "Txt_gm02"
+        Me.Txt_gm02.Size = New System.Drawing.Size(69, 19)
+        Me.Txt_gm02.TabIndex = 11
+        '
+        'Lbl_gm07
+        '
+        Me.Lbl_gm07.AutoSize = True
+        Me.Lbl_gm07.Location = New System.Drawing.Point(11, 130)
+        Me.Lbl_gm07.Name = "Lbl_gm07"
+        Me.Lbl_gm07.Size = New System.Drawing.Size(75, 12)
+        Me.Lbl_gm07.TabIndex = 10
+        Me.Lbl_gm07.Text = "震度の特性値"
+        '
+        'Lbl_gm06
+        '
+        Me.Lbl_gm06.AutoSize = True
+        Me.Lbl_gm06.Location = New System.Drawing.Point(11, 109)
+        Me.Lbl_gm06.Name = "Lbl_gm06"
+        Me.Lbl_gm06.Size = New System.Drawing.Size(65, 12)
+        Me.Lbl_gm06.TabIndex = 9
+        Me.Lbl_gm06.Text = "応答加速度"
+        '
+        'Lbl_gm05
+        '
+        Me.Lbl_gm05.AutoSize = True
+        Me.Lbl_gm05.Location = New System.Drawing.Point(11, 88)
+        Me.Lbl_gm05.Name = "Lbl_gm05"
+        Me.Lbl_gm05.Size = New System.Drawing.Size(53, 12)
+        Me.Lbl_gm05.TabIndex = 8
+        Me.Lbl_gm05.Text = "固有周期"
+        '
+        'Lbl_gm04
+        '
+        Me.Lbl_gm04.AutoSize = True
+        Me.Lbl_gm04.Location = New System.Drawing.Point(11, 67)
+        Me.Lbl_gm04.Name = "Lbl_gm04"
+        Me.Lbl_gm04.Size = New System.Drawing.Size(49, 12)
+        Me.Lbl_gm04.TabIndex = 7
+        Me.Lbl_gm04.Text = "バネ定数"
+        '
+        'Lbl_gm03
+        '
+        Me.Lbl_gm03.AutoSize = True
+        Me.Lbl_gm03.Location = New System.Drawing.Point(11, 46)
+        Me.Lbl_gm03.Name = "Lbl_gm03"
+        Me.Lbl_gm03.Size = New System.Drawing.Size(87, 12)
+        Me.Lbl_gm03.TabIndex = 6
+        Me.Lbl_gm03.Text = "自重及び載荷重"
+        '
+        'Btn_gm03
+        '
+        Me.Btn_gm03.Location = New System.Drawing.Point(204, 16)
+        Me.Btn_gm03.Name = "Btn_gm03"
+        Me.Btn_gm03.Size = New System.Drawing.Size(30, 22)
+        Me.Btn_gm03.TabIndex = 2
+        Me.Btn_gm03.Text = ">"
+        Me.Btn_gm03.UseVisualStyleBackColor = True
+        '
+        'Btn_gm02
+        '
+        Me.Btn_gm02.Location = New System.Drawing.Point(175, 16)
+        Me.Btn_gm02.Name = "Btn_gm02"
+        Me.Btn_gm02.Size = New System.Drawing.Size(30, 22)
+        Me.Btn_gm02.TabIndex = 1
+        Me.Btn_gm02.Text = "<"
+        Me.Btn_gm02.UseVisualStyleBackColor = True
+        '
+        'Cmb_gm
+        '
+        Me.Cmb_gm.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Cmb_gm.Font = New System.Drawing.Font("ＭＳ ゴシック", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Cmb_gm.FormattingEnabled = True
+        Me.Cmb_gm.Location = New System.Drawing.Point(9, 17)
+        Me.Cmb_gm.Name = "Cmb_gm"
+        Me.Cmb_gm.Size = New System.Drawing.Size(166, 20)
+        Me.Cmb_gm.TabIndex = 0
+        '
+        'GroupBox59
+        '
+        Me.GroupBox59.Controls.Add(Me.Lbl_gm02)
+        Me.GroupBox59.Controls.Add(Me.Txt_gm01)
+        Me.GroupBox59.Controls.Add(Me.Lbl_gm01)
+        Me.GroupBox59.Controls.Add(Me.Txt_gm00)
+        Me.GroupBox59.Controls.Add(Me.Lbl_gm00)
+        Me.GroupBox59.Location = New System.Drawing.Point(521, 4)
+        Me.GroupBox59.Name = "GroupBox59"
+        Me.GroupBox59.Size = New System.Drawing.Size(242, 60)
+        Me.GroupBox59.TabIndex = 2
+        Me.GroupBox59.TabStop = False
+        '
+        'Lbl_gm02
+        '
+        Me.Lbl_gm02.AutoSize = True
+        Me.Lbl_gm02.Location = New System.Drawing.Point(137, 36)
+        Me.Lbl_gm02.Name = "Lbl_gm02"
+        Me.Lbl_gm02.Size = New System.Drawing.Size(19, 12)
+        Me.Lbl_gm02.TabIndex = 19
+        Me.Lbl_gm02.Text = "(s)"
+        '
+        'Txt_gm01
+        '
+        Me.Txt_gm01.Location = New System.Drawing.Point(165, 33)
+        Me.Txt_gm01.Name = "Txt_gm01"
+        Me.Txt_gm01.Size = New System.Drawing.Size(69, 19)
+        Me.Txt_gm01.TabIndex = 3
+        '
+        'Lbl_gm01
+        '
+        Me.Lbl_gm01.AutoSize = True
+        Me.Lbl_gm01.Location = New System.Drawing.Point(26, 36)
+        Me.Lbl_gm01.Name = "Lbl_gm01"
+        Me.Lbl_gm01.Size = New System.Drawing.Size(53, 12)
+        Me.Lbl_gm01.TabIndex = 2
+        Me.Lbl_gm01.Text = "時間間隔"
+        '
+        'Txt_gm00
+        '
+        Me.Txt_gm00.Location = New System.Drawing.Point(165, 12)
+        Me.Txt_gm00.Name = "Txt_gm00"
+        Me.Txt_gm00.Size = New System.Drawing.Size(69, 19)
+        Me.Txt_gm00.TabIndex = 1
+        '
+        'Lbl_gm00
+        '
+        Me.Lbl_gm00.AutoSize = True
+        Me.Lbl_gm00.Location = New System.Drawing.Point(26, 15)
+        Me.Lbl_gm00.Name = "Lbl_gm00"
+        Me.Lbl_gm00.Size = New System.Drawing.Size(53, 12)
+        Me.Lbl_gm00.TabIndex = 0
+        Me.Lbl_gm00.Text = "減衰定数"
+        '
+        'Pic_gm
+        '
+        Me.Pic_gm.BackColor = System.Drawing.Color.Black
+        Me.Pic_gm.Location = New System.Drawing.Point(25, 20)
+        Me.Pic_gm.Name = "Pic_gm"
+        Me.Pic_gm.Size = New System.Drawing.Size(473, 418)
+        Me.Pic_gm.TabIndex = 13
+        Me.Pic_gm.TabStop = False
+        '
+        'Sb_V_gm
+        '
+        Me.Sb_V_gm.Location = New System.Drawing.Point(25, 4)
+        Me.Sb_V_gm.Minimum = -100
+        Me.Sb_V_gm.Name = "Sb_V_gm"
+        Me.Sb_V_gm.Size = New System.Drawing.Size(473, 451)
+        Me.Sb_V_gm.TabIndex = 0
+        '
+        'Sb_H_gm
+        '
+        Me.Sb_H_gm.Location = New System.Drawing.Point(9, 19)
+        Me.Sb_H_gm.Minimum = -100
+        Me.Sb_H_gm.Name = "Sb_H_gm"
+        Me.Sb_H_gm.Size = New System.Drawing.Size(505, 419)
+        Me.Sb_H_gm.TabIndex = 1
+        '
+        'OpenFileDialog1
+        '
+        Me.OpenFileDialog1.FileName = "OpenFileDialog1"
+        '
+        'frmShindo
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(792, 566)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.Tab_C006)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MainMenuStrip = Me.MenuStrip1
+        Me.Name = "frmShindo"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "設計震度の算定"
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        Me.Tab_C006.ResumeLayout(False)
+        Me.Tab_P000.ResumeLayout(False)
+        Me.GroupBox60.ResumeLayout(False)
+        Me.GroupBox60.PerformLayout()
+        Me.GroupBox59.ResumeLayout(False)
+        Me.GroupBox59.PerformLayout()
+        CType(Me.Pic_gm, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents MenuItem_Gamen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_All As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_Big As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_Small As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 計算CToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_Cal_Spc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_Cal_Tim As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tab_C006 As System.Windows.Forms.TabControl
+    Friend WithEvents Tab_P000 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox60 As System.Windows.Forms.GroupBox
+    Friend WithEvents Btn_gm01 As System.Windows.Forms.Button
+    Friend WithEvents Btn_gm00 As System.Windows.Forms.Button
+    Friend WithEvents Btn_gm03 As System.Windows.Forms.Button
+    Friend WithEvents Btn_gm02 As System.Windows.Forms.Button
+    Friend WithEvents Cmb_gm As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox59 As System.Windows.Forms.GroupBox
+    Friend WithEvents Pic_gm As System.Windows.Forms.PictureBox
+    Friend WithEvents Sb_V_gm As System.Windows.Forms.VScrollBar
+    Friend WithEvents Sb_H_gm As System.Windows.Forms.HScrollBar
+    Friend WithEvents Txt_gm00 As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_gm00 As System.Windows.Forms.Label
+    Friend WithEvents Txt_gm01 As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_gm01 As System.Windows.Forms.Label
+    Friend WithEvents Bt_OK As System.Windows.Forms.Button
+    Friend WithEvents Bt_Cancel As System.Windows.Forms.Button
+    Friend WithEvents Txt_gm06 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_gm05 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_gm04 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_gm03 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_gm02 As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_gm07 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_gm06 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_gm05 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_gm04 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_gm03 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_gm11 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_gm10 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_gm09 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_gm08 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_gm02 As System.Windows.Forms.Label
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+End Class
