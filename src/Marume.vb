@@ -1,5 +1,5 @@
 Module Marume
-    Public Function rnd455(ByVal Value As Double, ByVal kt As Double, ByVal Keta As Integer) As Double
+    Public Function rnd455(ByVal Value As Double, ByVal kt As Double, Optional ByVal Keta As Integer = 0) As Double
         Dim i As Integer        '符号フラグ
         Dim c As Double
         Dim Zahi As Double

@@ -6,7 +6,7 @@ Imports System.Windows.Forms
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement
 Imports Microsoft.VisualBasic
 
-Public Class GARDENIA_GRID
+Public Class AEC_GRID
 
     Inherits System.Windows.Forms.DataGridView
 
@@ -95,12 +95,12 @@ Public Class GARDENIA_GRID
     Public Img_Enb_False() As Image             'イメージカラムのEnbled = False時の画像Set
     Dim Img_Enb_Change = False                  'イメージカラムのEnbled = False時の画像を消すフラグ（False:無し,True:有り）
     Dim Img_Click_Flg As Boolean = True               'イメージカラムのFalse⇒True処理(True/False)
-    Public GARDENIA_FLG As Boolean = False
+    Public AEC_FLG As Boolean = False
 #End Region
 
 #Region "プロパティー定義"
 
-    Public Property Gardenia_Img_Click_Flg As Boolean
+    Public Property Aec_Img_Click_Flg As Boolean
         Get
             Return Img_Click_Flg
         End Get
@@ -109,7 +109,7 @@ Public Class GARDENIA_GRID
         End Set
     End Property
 
-    Public Property GARDENIA_HelpMsgFlag() As Boolean
+    Public Property AEC_HelpMsgFlag() As Boolean
         Get
             Return HelpFlg
         End Get
@@ -122,7 +122,7 @@ Public Class GARDENIA_GRID
     ''' The index is a column index. The array is rebuilt empty on every column change, so set texts
     ''' after the columns are final.
     ''' </summary>
-    Public Property GARDENIA_HelpMsgTxt(ByVal ColIndex As Integer) As String
+    Public Property AEC_HelpMsgTxt(ByVal ColIndex As Integer) As String
         Get
             Return HelpMsgTxt(ColIndex)
         End Get
@@ -132,10 +132,10 @@ Public Class GARDENIA_GRID
     End Property
 
     ''' <summary>
-    ''' Any object with a Text property. It must be set before GARDENIA_HelpMsgFlag is turned on,
+    ''' Any object with a Text property. It must be set before AEC_HelpMsgFlag is turned on,
     ''' because cell changes then write to it.
     ''' </summary>
-    Public Property GARDENIA_HelpMsgCtl() As Object
+    Public Property AEC_HelpMsgCtl() As Object
         Get
             Return HelpLabel
         End Get
@@ -144,7 +144,7 @@ Public Class GARDENIA_GRID
         End Set
     End Property
 
-    Public Property GARDENIA_CellColorCheckOn() As Color
+    Public Property AEC_CellColorCheckOn() As Color
         Get
             Return ChkBkOn_BkColor
         End Get
@@ -154,7 +154,7 @@ Public Class GARDENIA_GRID
     End Property
 
     '読み取り専用色（背景色）　property
-    Public Property GARDENIA_CellBackColorNotEdit() As Color
+    Public Property AEC_CellBackColorNotEdit() As Color
         Get
             Return NotEdit_BkColor
         End Get
@@ -164,7 +164,7 @@ Public Class GARDENIA_GRID
     End Property
 
     '読み取り専用色（文字色）　property
-    Public Property GARDENIA_CellForeColorNotEdit() As Color
+    Public Property AEC_CellForeColorNotEdit() As Color
         Get
             Return NotEdit_FrColor
         End Get
@@ -174,7 +174,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'データに対する行数
-    Public Property GARDENIA_RowCount() As Integer
+    Public Property AEC_RowCount() As Integer
         Get
             ' The number of leading filled rows. Paste, insert, delete and the menu use it as the
             ' data bound, and the next Set_LineNo recounts it.
@@ -186,7 +186,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'データに対する行番号表示
-    Public Property GARDENIA_LineNoFlag() As Boolean
+    Public Property AEC_LineNoFlag() As Boolean
         Get
             Return LineFlg
         End Get
@@ -196,7 +196,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'データグリッドビューのデータCopy&Paste &Del ContextMenuStri1
-    Public Property GARDENIA_LineMenuFlag() As Boolean
+    Public Property AEC_LineMenuFlag() As Boolean
         Get
             Return MenuFlg
         End Get
@@ -212,7 +212,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'データグリッドビューのGrid名称を送る・受け取る
-    Public Property GARDENIA_GridName() As String
+    Public Property AEC_GridName() As String
         Get
             Return GridName
         End Get
@@ -222,7 +222,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'データグリッドビューのDelete キー制御
-    Public Property GARDENIA_KeyCmdDelFlg() As Boolean
+    Public Property AEC_KeyCmdDelFlg() As Boolean
         Get
             Return KeyCmdDelFlg
         End Get
@@ -232,7 +232,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'データグリッドビューのカレントセル指示制御
-    Public Property GARDENIA_EnterFlg() As Boolean
+    Public Property AEC_EnterFlg() As Boolean
         Get
             Return EnterFlg
         End Get
@@ -242,7 +242,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'データグリッドビューのチェックボックス集計有り無しの設定（T:集計する　F:集計しない）
-    Public Property GARDENIA_Gyo_CFlg() As Boolean
+    Public Property AEC_Gyo_CFlg() As Boolean
         Get
             Return Gyo_CFlg
         End Get
@@ -252,7 +252,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'データグリッドビューのチェックボックス集計数の設定（N:チェクボックス集計数（0:集計しない　1以上:集計する数値設定））
-    Public Property GARDENIA_Gyo_Nmax() As Integer
+    Public Property AEC_Gyo_Nmax() As Integer
         Get
             Return Gyo_Nmax
         End Get
@@ -262,7 +262,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'データグリッドビューのセルの選択色のDisplay設定（F:選択時にセル背景色を変更しない。T:選択時にセル背景色を変更する。）
-    Public Property GARDENIA_SelectCellColor_Flg() As Boolean
+    Public Property AEC_SelectCellColor_Flg() As Boolean
         Get
             Return SelectCellColor_Flg
         End Get
@@ -272,7 +272,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'EditFlgData データーから読み取り専用の設定有り無し（T:有り（デフォルト）、F:無し）
-    Public Property GARDENIA_Cell_EditFlg() As Boolean
+    Public Property AEC_Cell_EditFlg() As Boolean
         Get
             Return Cell_EditFlg
         End Get
@@ -282,7 +282,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'Text/Fileの選択（T:Text（デフォルト）、F:File）
-    Public Property GARDENIA_Cell_TxtEditFlg() As Boolean
+    Public Property AEC_Cell_TxtEditFlg() As Boolean
         Get
             Return Cell_TxtEFlg
         End Get
@@ -292,7 +292,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'セル貼り付け時に行全体も変更する・しない
-    Public Property GARDENIA_Cell_Col_Flg() As Boolean
+    Public Property AEC_Cell_Col_Flg() As Boolean
         Get
             Return Cell_Col_Flg
         End Get
@@ -302,7 +302,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'セル貼り付け時の編集属性変更（省略時　True：編集可能　False：編集不可を継承）
-    Public Property GARDENIA_CellPst_ReadOnlyFlg() As Boolean
+    Public Property AEC_CellPst_ReadOnlyFlg() As Boolean
         Get
             Return CellPst_ReadOnlyFlg
         End Get
@@ -311,7 +311,7 @@ Public Class GARDENIA_GRID
         End Set
     End Property
     'データグリッドビュー Leave処理の制御（セル選択解除・しない）
-    Public Property GARDENIA_LeaveEv_Flg() As Integer
+    Public Property AEC_LeaveEv_Flg() As Integer
         Get
             Return LeaveEv_Flg
         End Get
@@ -321,7 +321,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'データグリッドビューに入力させるデータの最大値（0を設定時 最大値設定無し処理）
-    Public Property GARDENIA_Cell_MAX_Value() As Integer
+    Public Property AEC_Cell_MAX_Value() As Integer
         Get
             ' The property is Integer, so a fractional bound cannot be set through it; 0 means no
             ' maximum.
@@ -333,7 +333,7 @@ Public Class GARDENIA_GRID
     End Property
 
     'データグリッドビューに入力させるデータの最小値（0を設定時 最小値設定無し処理）
-    Public Property GARDENIA_Cell_MIN_Value() As Integer
+    Public Property AEC_Cell_MIN_Value() As Integer
         Get
             ' Integer as well; 0 means no minimum.
             Return Cell_MIN_Value
@@ -346,7 +346,7 @@ Public Class GARDENIA_GRID
     'データグリッドビューのイメージカラムのEnabled = False時の取り扱い時使用
     '0：未設定時 省略値 Enabled = False時の画像カラムはEnabled = False。set画像なし
     '0以外：Set画像設定時（Set_Img_Enb_False）Enabled = False時の画像カラムImg_Enb_Setの画像。
-    Public Property GARDENIA_Img_Enb_Change() As Integer
+    Public Property AEC_Img_Enb_Change() As Integer
         Get
             ' Img_Enb_Change is typed Object; only a comparison with 0 reads it.
             Return Img_Enb_Change
@@ -632,7 +632,7 @@ Public Class GARDENIA_GRID
     ''' Shows the True or False image for the stored state; other column types are ignored. The
     ''' images must be set after the last column change.
     ''' </summary>
-    Public Sub GARDENIA_Set_Image(ByVal nRow As Integer, ByVal nCol As Integer)
+    Public Sub AEC_Set_Image(ByVal nRow As Integer, ByVal nCol As Integer)
         If TypeOf Me.Columns(nCol) IsNot DataGridViewImageColumn Then Exit Sub
         If ImgValue(nRow, nCol) Then
             Me.Rows(nRow).Cells(nCol).Value = Img_Val_True(nCol)
@@ -706,7 +706,7 @@ Public Class GARDENIA_GRID
         End If
     End Function
 
-    Private Sub GARDENIA_GRID_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Me.CellEndEdit
+    Private Sub AEC_GRID_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Me.CellEndEdit
         If (TypeOf Me.Columns(e.ColumnIndex) Is DataGridViewTextBoxColumn) Or (TypeOf Me.Columns(e.ColumnIndex) Is DataGridViewComboBoxColumn) Then
             ' A non-empty text or combo cell whose format flag is on is rewritten from its numeric
             ' value. With format "#,##0.00" and comma grouping, "1234.5" becomes "1,234.50". Val
@@ -731,7 +731,7 @@ Public Class GARDENIA_GRID
         End If
     End Sub
 
-    Private Sub GARDENIA_GRID_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Me.CellEnter
+    Private Sub AEC_GRID_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Me.CellEnter
         If Me.CurrentCell.ColumnIndex >= 0 Then
             If HelpFlg = True Then
                 HelpLabel.Text = HelpMsgTxt(Me.CurrentCell.ColumnIndex)
@@ -760,7 +760,7 @@ Public Class GARDENIA_GRID
 
     End Sub
 
-    Private Sub GARDENIA_GRID_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Me.CellValueChanged
+    Private Sub AEC_GRID_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Me.CellValueChanged
         If (e.ColumnIndex >= 0 And e.RowIndex >= 0) Then
             If TypeOf Me.Columns(e.ColumnIndex) Is DataGridViewTextBoxColumn Then
                 ' A limit of 0 means no limit, so 0 itself can never be a bound. A value past a
@@ -781,7 +781,7 @@ Public Class GARDENIA_GRID
         End If
     End Sub
 
-    Private Sub GARDENIA_GRID_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.CurrentCellChanged
+    Private Sub AEC_GRID_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.CurrentCellChanged
 
         Dim i, j, k, l As Integer
 
@@ -828,7 +828,7 @@ Public Class GARDENIA_GRID
     ''' Delete, Ctrl+C and Ctrl+V act only while the context menu is enabled. Delete removes the
     ''' selected rows as the menu item does, copying them to the clipboard first.
     ''' </summary>
-    Private Sub GARDENIA_GRID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub AEC_GRID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If MenuFlg = True Then
             If e.KeyCode = Keys.Delete Then
                 Call Call_Grid_Data_Del()
@@ -840,7 +840,7 @@ Public Class GARDENIA_GRID
         End If
     End Sub
 
-    Private Sub GARDENIA_GRID_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+    Private Sub AEC_GRID_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
         ' Selection is cleared on leaving only while LeaveEv_Flg is 0.
         If LeaveEv_Flg = 0 Then Me.ClearSelection()     'セル選択解除
     End Sub
@@ -852,7 +852,7 @@ Public Class GARDENIA_GRID
     ''' texts and column images must therefore be set after the last column change, or they are
     ''' lost.
     ''' </summary>
-    Private Sub GARDENIA_GRID_ColumnAdded(ByVal sender As Object, ByVal e As DataGridViewColumnEventArgs) Handles Me.ColumnAdded
+    Private Sub AEC_GRID_ColumnAdded(ByVal sender As Object, ByVal e As DataGridViewColumnEventArgs) Handles Me.ColumnAdded
         Call Redim_Keta_Moji()                          '数値フォーマット変数 配列UpDate
         Call Set_EditFlgData()                          '列・行設定（UDT) 配列UpDate
         Call Set_CellofAlign_Color()                    'ヘルプ　配列UpDate
@@ -866,7 +866,7 @@ Public Class GARDENIA_GRID
     ''' and clears ImgValue, so per-cell formats from the four-argument Set_KetaMoji and any image
     ''' state set earlier are lost. Set them after the rows exist.
     ''' </summary>
-    Private Sub GARDENIA_GRID_RowsAdded(ByVal sender As Object, ByVal e As DataGridViewRowsAddedEventArgs) Handles Me.RowsAdded
+    Private Sub AEC_GRID_RowsAdded(ByVal sender As Object, ByVal e As DataGridViewRowsAddedEventArgs) Handles Me.RowsAdded
         ' Cleared so that the CellEnter following a row addition does not send F2 into a combo
         ' cell.
         Cmb_Clk_Flg = False
@@ -884,7 +884,7 @@ Public Class GARDENIA_GRID
         Next
     End Sub
 
-    Private Sub GARDENIA_GRID_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub AEC_GRID_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Call Set_ContextMenuStrip_List()         'メニュー１表示・非表示処理
         End If
@@ -2183,7 +2183,7 @@ Public Class GARDENIA_GRID
 #End Region
 
 #Region "CellValidatingイベント"
-    Private Sub GARDENIA_GRID_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles Me.CellValidating
+    Private Sub AEC_GRID_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles Me.CellValidating
         Dim newChar As DataGridViewComboBoxColumn
         Dim clickedItem As Object
         Dim clickedString As String
@@ -2233,7 +2233,7 @@ Public Class GARDENIA_GRID
     ''' state; with False it can only turn it on. Read-only image cells do not change, but the row's
     ''' rules are reapplied either way.
     ''' </summary>
-    Private Sub GARDENIA_GRID_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Me.CellClick
+    Private Sub AEC_GRID_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Me.CellClick
         Dim HCol As Integer = Me.CurrentCell.ColumnIndex
         Dim HRow As Integer = Me.CurrentCell.RowIndex
         If Me.CurrentCell.ColumnIndex >= 0 Then

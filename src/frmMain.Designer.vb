@@ -1,0 +1,236 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    'Form はコンポーネント一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
+        Me.MenuItem_File = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_Save = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_SaveAs = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
+        Me.F_ToolStripMenuItem02 = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_Print = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_RecentFile00 = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_RecentFile01 = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_RecentFile02 = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_RecentFile03 = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_RecentFile04 = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_Help = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_About = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.ToolStripButton3 = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripButton4 = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripButton5 = New System.Windows.Forms.ToolStripButton
+        Me.Tab_Main = New System.Windows.Forms.TabControl
+        Me.TabPage00 = New System.Windows.Forms.TabPage
+        Me.GridofCalJoken = New VELNONIA.AEC_GRID
+        Me.Bt_Shindo = New System.Windows.Forms.Button
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog
+        Me.MenuStrip1.SuspendLayout()
+        Me.ToolStrip1.SuspendLayout()
+        Me.Tab_Main.SuspendLayout()
+        Me.TabPage00.SuspendLayout()
+        CType(Me.GridofCalJoken, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem_File, Me.MenuItem_Help})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(1000, 24)
+        Me.MenuStrip1.TabIndex = 0
+        '
+        'MenuItem_File
+        '
+        Me.MenuItem_File.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem_Save, Me.MenuItem_SaveAs, Me.ToolStripSeparator1, Me.F_ToolStripMenuItem02, Me.MenuItem_Print, Me.MenuItem_RecentFile00, Me.MenuItem_RecentFile01, Me.MenuItem_RecentFile02, Me.MenuItem_RecentFile03, Me.MenuItem_RecentFile04})
+        Me.MenuItem_File.Name = "MenuItem_File"
+        Me.MenuItem_File.Text = "ファイル(&F)"
+        '
+        'MenuItem_Save
+        '
+        Me.MenuItem_Save.Name = "MenuItem_Save"
+        Me.MenuItem_Save.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.MenuItem_Save.Text = "上書き保存(&S)"
+        '
+        'MenuItem_SaveAs
+        '
+        Me.MenuItem_SaveAs.Name = "MenuItem_SaveAs"
+        Me.MenuItem_SaveAs.Text = "名前を付けて保存(&A)..."
+        '
+        'F_ToolStripMenuItem02
+        '
+        Me.F_ToolStripMenuItem02.Name = "F_ToolStripMenuItem02"
+        Me.F_ToolStripMenuItem02.Text = "印刷設定(&U)..."
+        '
+        'MenuItem_Print
+        '
+        Me.MenuItem_Print.Name = "MenuItem_Print"
+        Me.MenuItem_Print.Text = "印刷(&P)..."
+        '
+        'MenuItem_RecentFile00 (VB6 の区切り位置。表示しない)
+        '
+        Me.MenuItem_RecentFile00.Name = "MenuItem_RecentFile00"
+        Me.MenuItem_RecentFile00.Visible = False
+        '
+        'MenuItem_RecentFile01
+        '
+        Me.MenuItem_RecentFile01.Name = "MenuItem_RecentFile01"
+        Me.MenuItem_RecentFile01.Visible = False
+        '
+        'MenuItem_RecentFile02
+        '
+        Me.MenuItem_RecentFile02.Name = "MenuItem_RecentFile02"
+        Me.MenuItem_RecentFile02.Visible = False
+        '
+        'MenuItem_RecentFile03
+        '
+        Me.MenuItem_RecentFile03.Name = "MenuItem_RecentFile03"
+        Me.MenuItem_RecentFile03.Visible = False
+        '
+        'MenuItem_RecentFile04
+        '
+        Me.MenuItem_RecentFile04.Name = "MenuItem_RecentFile04"
+        Me.MenuItem_RecentFile04.Visible = False
+        '
+        'MenuItem_Help
+        '
+        Me.MenuItem_Help.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem_About})
+        Me.MenuItem_Help.Name = "MenuItem_Help"
+        Me.MenuItem_Help.Text = "ヘルプ(&H)"
+        '
+        'MenuItem_About
+        '
+        Me.MenuItem_About.Name = "MenuItem_About"
+        Me.MenuItem_About.Text = "バージョン情報(&A)..."
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton3, Me.ToolStripButton4, Me.ToolStripButton5})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(1000, 25)
+        Me.ToolStrip1.TabIndex = 1
+        '
+        'ToolStripButton3
+        '
+        Me.ToolStripButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton3.Name = "ToolStripButton3"
+        Me.ToolStripButton3.Text = "上書き保存"
+        '
+        'ToolStripButton4
+        '
+        Me.ToolStripButton4.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton4.Name = "ToolStripButton4"
+        Me.ToolStripButton4.Text = "名前を付けて保存"
+        '
+        'ToolStripButton5
+        '
+        Me.ToolStripButton5.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton5.Name = "ToolStripButton5"
+        Me.ToolStripButton5.Text = "印刷"
+        '
+        'Tab_Main
+        '
+        Me.Tab_Main.Controls.Add(Me.TabPage00)
+        Me.Tab_Main.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Tab_Main.Location = New System.Drawing.Point(0, 49)
+        Me.Tab_Main.Name = "Tab_Main"
+        Me.Tab_Main.SelectedIndex = 0
+        Me.Tab_Main.Size = New System.Drawing.Size(1000, 651)
+        Me.Tab_Main.TabIndex = 2
+        '
+        'TabPage00
+        '
+        Me.TabPage00.Controls.Add(Me.GridofCalJoken)
+        Me.TabPage00.Controls.Add(Me.Bt_Shindo)
+        Me.TabPage00.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage00.Name = "TabPage00"
+        Me.TabPage00.Size = New System.Drawing.Size(992, 625)
+        Me.TabPage00.TabIndex = 0
+        Me.TabPage00.Text = "基本条件"
+        Me.TabPage00.UseVisualStyleBackColor = True
+        '
+        'GridofCalJoken
+        '
+        Me.GridofCalJoken.AllowUserToAddRows = False
+        Me.GridofCalJoken.AllowUserToDeleteRows = False
+        Me.GridofCalJoken.Location = New System.Drawing.Point(12, 12)
+        Me.GridofCalJoken.Name = "GridofCalJoken"
+        Me.GridofCalJoken.Size = New System.Drawing.Size(480, 46)
+        Me.GridofCalJoken.TabIndex = 0
+        '
+        'Bt_Shindo
+        '
+        Me.Bt_Shindo.Location = New System.Drawing.Point(498, 12)
+        Me.Bt_Shindo.Name = "Bt_Shindo"
+        Me.Bt_Shindo.Size = New System.Drawing.Size(120, 24)
+        Me.Bt_Shindo.TabIndex = 1
+        Me.Bt_Shindo.Text = "設計震度の算定..."
+        Me.Bt_Shindo.UseVisualStyleBackColor = True
+        '
+        'frmMain
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1000, 640)
+        Me.Controls.Add(Me.Tab_Main)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.MainMenuStrip = Me.MenuStrip1
+        Me.Name = "frmMain"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "鋼管式防波堤2007 - 無題"
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        Me.TabPage00.ResumeLayout(False)
+        CType(Me.GridofCalJoken, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Tab_Main.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents MenuItem_File As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_Save As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_SaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents F_ToolStripMenuItem02 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_Print As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_RecentFile00 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_RecentFile01 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_RecentFile02 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_RecentFile03 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_RecentFile04 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_Help As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_About As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Bt_Shindo As System.Windows.Forms.Button
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tab_Main As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage00 As System.Windows.Forms.TabPage
+    Friend WithEvents GridofCalJoken As VELNONIA.AEC_GRID
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+End Class
