@@ -5,7 +5,7 @@ cd "$(dirname "$0")"
 dotnet build tests/Tests.vbproj -nologo -v q
 cd tests/bin/Debug/net48
 set +e
-MONO_IOMAP=all xvfb-run -a mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" Tests.dll -parallel none | tee xunit.log
+MONO_IOMAP=all xvfb-run -a mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" Tests.dll -parallel none -noshadow | tee xunit.log
 rc=${PIPESTATUS[0]}
 awk '/Tests  Total:/ { gsub(",", ""); print "xunit: " ($3 - $5 - $7 - $9) " passed, " ($5 + $7) " failed, " $9 " skipped" }' xunit.log
 exit $rc

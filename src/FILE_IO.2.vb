@@ -47,13 +47,13 @@ Partial Module FILE_IO
         SelPtnB = -1
 
         Call GetFilePath(NFname, ELTENIA_FPATH, ELTENIA_FTitle) 'ファイル名をpathとtitleに分ける
-        ' The match is case-sensitive on the last three characters; any other ending, including
+        ' The match is case-sensitive on the file's ending; any other ending, including
         ' .cdt, goes to OpenFile_cw2.
         If (Microsoft.VisualBasic.Right(NFname, 3) = "ws3") Then
             Call OpenFile(NFname)
         ElseIf (Microsoft.VisualBasic.Right(NFname, 3) = "ws2") Then
             Call OpenFile_ws2(NFname)
-        ElseIf (Microsoft.VisualBasic.Right(NFname, 3) = "eltenia") Then
+        ElseIf (Microsoft.VisualBasic.Right(NFname, 7) = "eltenia") Then
             Call OpenFile_eltenia(NFname, 0)
         Else
             Call OpenFile_cw2(NFname)
@@ -181,9 +181,9 @@ Partial Module FILE_IO
         If MojiMax <= 0 Then FPath = "" : FName = "" : Exit Sub
         For I = MojiMax To 1 Step -1
             strMoji = Mid(Moji, I, 1)
-            If strMoji = "\" Then Exit For
+            If strMoji = "\" Or strMoji = "/" Then Exit For
         Next I
-        ' With no backslash the loop ends at I = 0, giving an empty path and the whole string as
+        ' With no separator the loop ends at I = 0, giving an empty path and the whole string as
         ' the name. "C:\a\b.ws3" gives "C:\a\" and "b.ws3".
         FPath = Mid(Moji, 1, I)
         FName = Mid(Moji, I + 1)

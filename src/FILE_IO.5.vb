@@ -44,7 +44,7 @@ Partial Module FILE_IO
                             '鋼管杭鋼材定数
                             mLineData = StrTool.ValToStr(Eltenia.BK(i).Gn(j).Gko(k), "#0.00", 10) &
                                         StrTool.ValToStr(Eltenia.BK(i).Gn(j).Ako(k), "#0.00", 10) &
-                                        StrTool.ValToStr(Eltenia.BK(i).Gn(j).MKh(k), "#0.00", 10) &
+                                        StrTool.ValToStr(Eltenia.BK(i).Gn(j).Mko(k), "#0.00", 10) &
                                         StrTool.ValToStr(Eltenia.BK(i).Gn(j).Vko(k), "#0.00", 10)
                             sw.WriteLine(mLineData)
                             '補強材定数

@@ -4,9 +4,62 @@
 ''' </summary>
 Public Class frmMain
 
+    Public Delegate Sub PageProc()
+    ' 各タブの Eltenia→画面 (Set), 画面→Eltenia (Get), 絵の描き直し (Draw)
+    Private Pg_Set(11), Pg_Get(11), Pg_Draw(11) As PageProc
+    ' 入力コントロール → {タブ番号, 添字} (Msg_Lst.Disp_Msg の引数)
+    Private Ctl_Tab As New Dictionary(Of Control, Integer())
+    Private Loading As Boolean  ' 画面へ表示中は変更を更新として数えない
+
     Public Sub New()
         InitializeComponent()
         Set_Grid_CalJoken(GridofCalJoken)
+        Reg_Ctl(0, 0, GridofCalJoken)
+    End Sub
+
+    ''' <summary>
+    ''' タブ TabNo の表示・取込・描画の処理を登録する。
+    ''' </summary>
+    Public Sub Reg_Page(ByVal TabNo As Integer, ByVal SetProc As PageProc, ByVal GetProc As PageProc, ByVal DrawProc As PageProc)
+        Pg_Set(TabNo) = SetProc
+        Pg_Get(TabNo) = GetProc
+        Pg_Draw(TabNo) = DrawProc
+    End Sub
+
+    ''' <summary>
+    ''' コントロール配列を登録する: Start + 配列の添字が Disp_Msg の Index (Nothing の要素は飛ばす)。
+    ''' 入るとヘルプ文を表示し、変更で更新フラグを立ててタブの絵を描き直す。
+    ''' </summary>
+    Public Sub Reg_Ctl(ByVal TabNo As Integer, ByVal Start As Integer, ByVal ParamArray Ctls() As Control)
+        Dim i As Integer
+        For i = 0 To Ctls.Length - 1
+            If Ctls(i) Is Nothing Then Continue For
+            Ctl_Tab(Ctls(i)) = New Integer() {TabNo, Start + i}
+            AddHandler Ctls(i).Enter, AddressOf Ctl_Enter
+            If TypeOf Ctls(i) Is TextBox Then
+                AddHandler Ctls(i).TextChanged, AddressOf Ctl_Changed
+            ElseIf TypeOf Ctls(i) Is RadioButton Then
+                AddHandler CType(Ctls(i), RadioButton).CheckedChanged, AddressOf Ctl_Changed
+            ElseIf TypeOf Ctls(i) Is CheckBox Then
+                AddHandler CType(Ctls(i), CheckBox).CheckedChanged, AddressOf Ctl_Changed
+            ElseIf TypeOf Ctls(i) Is ComboBox Then
+                AddHandler CType(Ctls(i), ComboBox).SelectedIndexChanged, AddressOf Ctl_Changed
+            ElseIf TypeOf Ctls(i) Is DataGridView Then
+                AddHandler CType(Ctls(i), DataGridView).CellValueChanged, AddressOf Ctl_Changed
+            End If
+        Next
+    End Sub
+
+    Private Sub Ctl_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim ti() As Integer = Ctl_Tab(CType(sender, Control))
+        Lbl_Msg.Text = Disp_Msg(sender, ti(0), ti(1))
+    End Sub
+
+    Private Sub Ctl_Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Loading Then Exit Sub
+        FState.Dirty = True
+        Dim tn As Integer = Ctl_Tab(CType(sender, Control))(0)
+        If Pg_Draw(tn) IsNot Nothing Then Pg_Draw(tn)()
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -26,6 +79,58 @@ Public Class frmMain
         Set_HelpName()
         RecentFile = New ToolStripMenuItem() {MenuItem_RecentFile00, MenuItem_RecentFile01, MenuItem_RecentFile02, MenuItem_RecentFile03, MenuItem_RecentFile04}
         GetRecentFile()
+
+        FileNew()
+        Set_ElteniaData()
+    End Sub
+
+    '   ファイル
+    Private Sub MenuItem_New_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem_New.Click, ToolStripButton1.Click
+        FileNew()
+        Set_ElteniaData()
+    End Sub
+
+    Private Sub MenuItem_Open_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem_Open.Click, ToolStripButton2.Click
+        If File_Open(0, "") <> -1 Then Set_ElteniaData()
+    End Sub
+
+    Private Sub MenuItem_RecentFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem_RecentFile01.Click, MenuItem_RecentFile02.Click, MenuItem_RecentFile03.Click, MenuItem_RecentFile04.Click
+        If File_Open(1, CType(sender, ToolStripMenuItem).Text) <> -1 Then Set_ElteniaData()
+    End Sub
+
+    Private Sub MenuItem_Save_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem_Save.Click, ToolStripButton3.Click
+        ChkElteniaData()
+        File_Save()
+    End Sub
+
+    Private Sub MenuItem_SaveAs_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem_SaveAs.Click, ToolStripButton4.Click
+        ChkElteniaData()
+        File_SaveAs()
+    End Sub
+
+    Private Sub MenuItem_Exit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem_Exit.Click
+        Close()
+    End Sub
+
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If SP_MODE <> -1 AndAlso SaveCheck() = 2 Then e.Cancel = True
+    End Sub
+
+    '   F1: 表示中のタブ (と副タブ) のヘルプ
+    Private Sub MenuItem_HelpPage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem_HelpPage.Click
+        Open_Help()
+    End Sub
+
+    Private Sub Open_Help()
+        Dim sb As Integer = 0
+        Dim RTN As Long
+        For Each c As Control In Tab_Main.SelectedTab.Controls
+            If TypeOf c Is TabControl Then sb = CType(c, TabControl).SelectedIndex
+        Next
+        If HlpNm(Tab_Main.SelectedIndex, sb) = "" Then Exit Sub
+        ChDrive(ELTENIA_PATH)
+        ChDir(ELTENIA_PATH)
+        RTN = ShellExecute(GetDesktopWindow(), "open", "help\" & HlpNm(Tab_Main.SelectedIndex, sb), vbNullString, vbNullString, 5)
     End Sub
 
     ''' <summary>
@@ -64,6 +169,7 @@ Public Class frmMain
     ''' Eltenia の内容を画面に表示する (新規作成・読込の後)。
     ''' </summary>
     Public Sub Set_ElteniaData()
+        Loading = True
         With GridofCalJoken.Rows(0)
             .Cells(0).Value = Format(Eltenia.snd.sw_snd, "0")
             .Cells(1).Value = Format(Eltenia.snd.ksu(0), "##0.000")
@@ -71,6 +177,14 @@ Public Class frmMain
             .Cells(3).Value = Format(Eltenia.snd.ksu(2), "##0.000")
             .Cells(4).Value = Format(Eltenia.snd.khData, "##0.000")
         End With
+        For Each p As PageProc In Pg_Set
+            If p IsNot Nothing Then p()
+        Next
+        Loading = False
+        FState.Dirty = 0
+        For Each p As PageProc In Pg_Draw
+            If p IsNot Nothing Then p()
+        Next
     End Sub
 
     ''' <summary>
@@ -84,6 +198,9 @@ Public Class frmMain
             Eltenia.snd.ksu(2) = Val(.Cells(3).Value)
             Eltenia.snd.khData = Val(.Cells(4).Value)
         End With
+        For Each p As PageProc In Pg_Get
+            If p IsNot Nothing Then p()
+        Next
     End Sub
 
 End Class

@@ -12,7 +12,40 @@ Public Class StartTests
             Assert.False(f.MenuItem_Save.Enabled)
             Assert.False(f.ToolStripButton5.Enabled)
             Assert.Equal(ELTENIA_PATH, System.IO.Directory.GetCurrentDirectory())
+            Assert.Equal(1, Eltenia.kjk.k_n)   ' 新規作成のひな形
         Finally
+            Global.VELNONIA.My.MyProject.Forms.frmMain = Nothing
+        End Try
+    End Sub
+
+    '   ライセンス確認の後 (SP_MODE = 1) から: 新規作成・開く・最近使ったファイル・終了時の保存確認
+    <Fact>
+    Public Sub FileMenuOpensListsRecentAndAsksToSaveOnExit()
+        Ui.StartAutoClose()
+        Dim f As frmMain = Global.VELNONIA.My.MyProject.Forms.frmMain
+        Dim p As String = System.IO.Path.GetTempPath() & "mw1.ws3"
+        f.Show()
+        Try
+            SP_MODE = 1 : Sp_Pro_Menu_Check()
+            Eltenia.snd.khData = 0.25
+            SaveFileAs(p, 1)
+            f.MenuItem_New.PerformClick()
+            Assert.Equal("0.000", f.GridofCalJoken.Rows(0).Cells(4).Value)
+            Assert.NotEqual(-1, File_Open(1, p))
+            Assert.Equal(p, f.MenuItem_RecentFile01.Text)
+            f.MenuItem_New.PerformClick()
+            f.MenuItem_RecentFile01.PerformClick()
+            Assert.Equal("鋼管式防波堤2007 - mw1", f.Text)
+            Assert.Equal("0.250", f.GridofCalJoken.Rows(0).Cells(4).Value)
+
+            f.GridofCalJoken.Rows(0).Cells(4).Value = "0.5"
+            Assert.Equal(-1, FState.Dirty)
+            Ui.Answer = DialogResult.Cancel
+            f.MenuItem_Exit.PerformClick()
+            Assert.Contains("保存確認", Ui.Captions)
+            Assert.True(f.Visible)
+        Finally
+            SP_MODE = -1
             Global.VELNONIA.My.MyProject.Forms.frmMain = Nothing
         End Try
     End Sub
