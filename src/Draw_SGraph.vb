@@ -559,6 +559,7 @@ Module Draw_SGraph
 
         Draw_Graph_Line(0, Pic_gm, Pic_bm)
         frmShindo.Draw_Cmb_Point_Data()
+        Pic_gm.Invalidate()                 '再描画されるようにする
 
     End Sub
 

@@ -14,7 +14,7 @@ Public Class frmShindo
     ''' Selection state: below 0 means normal display, 0 means waiting for the first corner, 1 means
     ''' the first corner is set and the rectangle follows the mouse.
     ''' </summary>
-    Dim Mse_sw As Integer
+    Dim Mse_sw As Integer = -1
     Dim Mse_xa As Integer
     Dim Mse_ya As Integer
     Dim Mse_xb As Integer
@@ -29,7 +29,7 @@ Public Class frmShindo
     ''' <summary>
     ''' Dsp_md is -1 for no zoom mode, 0 for enlarge and 1 for shrink.
     ''' </summary>
-    Dim Dsp_md As Integer
+    Dim Dsp_md As Integer = -1
     ''' <summary>
     ''' When True, Paint draws the yellow selection rectangle over the graph.
     ''' </summary>
@@ -144,6 +144,7 @@ Public Class frmShindo
         Call Draw_SGraph.Mk_Graph_Scl()
         Call Draw_SGraph.Draw_Graph_Line(0, Pic_gm, Pic_bm)
         Call Draw_Cmb_Point_Data()
+        Pic_gm.Invalidate()                                 '   再描画されるようにする
     End Sub
     ' *拡大
     Private Sub MenuItem_Big_Click(sender As Object, e As EventArgs) Handles MenuItem_Big.Click
@@ -845,6 +846,7 @@ fin1:
     Private Sub Cmb_gm_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Cmb_gm.SelectedIndexChanged
         Call Draw_SGraph.Draw_Graph_Line(0, Pic_gm, Pic_bm)       '   グラフへの出力
         Call Draw_Cmb_Point_Data()                                                  '   作用位置の印字
+        Pic_gm.Invalidate()                                                         '   再描画されるようにする
     End Sub
 
     ''' <summary>

@@ -1,14 +1,19 @@
 ''' <summary>
 ''' 試験用: プログラムが出すメッセージボックス (Windows Forms 内部の画面) を記録し、Answer で閉じる。
+''' CloseOwnForms のときはプログラム自身のモーダル画面 (frmError など) も名前を記録し、閉じるボタンと同じく破棄する。
 ''' </summary>
 Public Module Ui
     Public ReadOnly Captions As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
+    Public BeforeAnswer As Action(Of Form)       ' 閉じる前に呼ぶ (例: ファイル選択画面の結果を入れる)
+    Public CloseOwnForms As Boolean     ' プログラム自身のモーダル画面も閉じる
     Private WithEvents Tmr As Timer
 
     Public Sub StartAutoClose()
         Captions.Clear()
         Answer = DialogResult.OK
+        BeforeAnswer = Nothing
+        CloseOwnForms = False
         If Tmr Is Nothing Then
             Tmr = New Timer With {.Interval = 50}
             Tmr.Start()
@@ -19,7 +24,11 @@ Public Module Ui
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.Modal AndAlso f.GetType().Assembly Is GetType(Form).Assembly Then
                 Captions.Add(f.Text)
+                If BeforeAnswer IsNot Nothing Then BeforeAnswer(f)
                 f.DialogResult = Answer
+            ElseIf CloseOwnForms AndAlso f.Modal AndAlso f.GetType().Assembly Is GetType(frmMain).Assembly Then
+                Captions.Add(f.Name)
+                f.Dispose()
             End If
         Next
     End Sub
