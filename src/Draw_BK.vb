@@ -1170,6 +1170,7 @@ Module Draw_BK
             scl0 = dd
         End If
         scl = CInt(1 / scl0)
+        If scl < 1 Then scl = 1                         ' 1 m が 1 ピクセルに満たない外形でも格子の間隔を 0 にしない（Step 0 で止まらない）
         scl0 = 1 / scl
 
         Pic_bm.Clear(Color.Black)

@@ -35,6 +35,9 @@ Partial Class frmMain
         Me.MenuItem_RecentFile04 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
         Me.MenuItem_Exit = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_Keisan = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_Calc = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuItem_Shindo = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuItem_Help = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuItem_HelpPage = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuItem_About = New System.Windows.Forms.ToolStripMenuItem
@@ -72,7 +75,7 @@ Partial Class frmMain
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem_File, Me.MenuItem_Help})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem_File, Me.MenuItem_Keisan, Me.MenuItem_Help})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1000, 24)
@@ -146,6 +149,23 @@ Partial Class frmMain
         '
         Me.MenuItem_Exit.Name = "MenuItem_Exit"
         Me.MenuItem_Exit.Text = "終了(&X)"
+        '
+        'MenuItem_Keisan
+        '
+        Me.MenuItem_Keisan.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItem_Calc, Me.MenuItem_Shindo})
+        Me.MenuItem_Keisan.Name = "MenuItem_Keisan"
+        Me.MenuItem_Keisan.Text = "計算(&C)"
+        '
+        'MenuItem_Calc
+        '
+        Me.MenuItem_Calc.Name = "MenuItem_Calc"
+        Me.MenuItem_Calc.ShortcutKeys = System.Windows.Forms.Keys.F5
+        Me.MenuItem_Calc.Text = "計算実行(&R)"
+        '
+        'MenuItem_Shindo
+        '
+        Me.MenuItem_Shindo.Name = "MenuItem_Shindo"
+        Me.MenuItem_Shindo.Text = "設計震度の算定(&S)..."
         '
         'MenuItem_Help
         '
@@ -381,6 +401,9 @@ Partial Class frmMain
     Friend WithEvents MenuItem_RecentFile04 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents MenuItem_Exit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_Keisan As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_Calc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuItem_Shindo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItem_Help As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItem_HelpPage As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItem_About As System.Windows.Forms.ToolStripMenuItem

@@ -15,6 +15,9 @@ Public Class frmMain
         InitializeComponent()
         Set_Grid_CalJoken(GridofCalJoken)
         Reg_Ctl(0, 0, GridofCalJoken)
+        Init_Page0_3()
+        Init_Page4_7()
+        Init_Page8_11()
     End Sub
 
     ''' <summary>
@@ -79,6 +82,10 @@ Public Class frmMain
         Set_HelpName()
         RecentFile = New ToolStripMenuItem() {MenuItem_RecentFile00, MenuItem_RecentFile01, MenuItem_RecentFile02, MenuItem_RecentFile03, MenuItem_RecentFile04}
         GetRecentFile()
+        ' 鋼管杭・Ｈ形鋼のカタログ (杭寸法タブのカタログ値)
+        Read_KKui_Data(ELTENIA_PATH & "\KKui_Data.dat")
+        Read_H_ko_Data(ELTENIA_PATH & "\H_ko_Data.dat")
+        Read_Hko_name()
 
         FileNew()
         Set_ElteniaData()
@@ -157,8 +164,40 @@ Public Class frmMain
         frmAbout.ShowDialog(Me)
     End Sub
 
+    '   計算の実行 (frmShindo の固有周期の算定と同じ手順): データチェック → 計算ファイル → wkbcal.exe
+    '   → 計算結果の確認 → 計算結果画面
+    Private Sub MenuItem_Calc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem_Calc.Click
+        ChDrive(ELTENIA_PATH)
+        ChDir(ELTENIA_PATH)
+        ChkElteniaData()
+        If Chk_Data(0) <> 0 OrElse ChkSpc_Data() <> 0 Then
+            frmError.ShowDialog(Me)
+            Exit Sub
+        End If
+        SaveFileAs("ELTENIA_WIN.CAL", 1)
+        Save_TIME_AND_CAL_DATA()
+        Save_CAL_FLG(0)                 '   設計計算
+        Using p As Process = Process.Start("wkbcal.exe")
+            p.WaitForExit()
+        End Using
+        ' 計算中断: 理由 (kui_elm) があれば表示する
+        If Read_WKB_FLG() <> 0 Then
+            If Chk_Read_KUI_ELM() <> 0 Then frmError.ShowDialog(Me)
+            Exit Sub
+        End If
+        If Chk_Read_KUI_FSK() <> 0 Then frmError.ShowDialog(Me)     '   注意のみ
+        If Chk_Read_KUI_KJ() <> 0 Then
+            frmError.ShowDialog(Me)
+            Exit Sub
+        End If
+        Read_ELTENIA_SW()
+        FState.Cal = -1
+        frmRslt.ShowDialog(Me)
+        My.Forms.frmRslt = Nothing
+    End Sub
+
     '   設計震度の算定 (OK で Eltenia.snd.khData と GridofCalJoken の設計震度が更新される)
-    Private Sub Bt_Shindo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Bt_Shindo.Click
+    Private Sub Bt_Shindo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Bt_Shindo.Click, MenuItem_Shindo.Click
         Dim kh As Double = Eltenia.snd.khData
         frmShindo.ShowDialog(Me)
         My.Forms.frmShindo = Nothing
