@@ -58,10 +58,27 @@ Public Class frmKuiNum
     End Sub
 
     Private Sub Set_Grid_KuiNum_Data(ByVal Grid As AEC_GRID)
+        Dim i As Integer
+
+        ' 行 i は杭列 i + 1 の杭本数 (Eltenia.kus.Kuihon)。杭列数 k_n より後の行は空欄
+        Lbl_gm.Text = "杭列ごとの杭本数"
+        For i = 0 To Grid.RowCount - 1
+            If i < Eltenia.kjk.k_n Then
+                Grid.Rows(i).Cells(0).Value = Format(Eltenia.kus.Kuihon(i), "##0")
+            Else
+                Grid.Rows(i).Cells(0).Value = ""
+            End If
+        Next i
+        Grid.AEC_RowCount = Eltenia.kjk.k_n
 
     End Sub
 
     Private Sub Get_Grid_KuiNum_Data(ByVal Grid As AEC_GRID)
+        Dim i As Integer
+
+        For i = 0 To Eltenia.kjk.k_n - 1
+            Eltenia.kus.Kuihon(i) = Val(Grid.Rows(i).Cells(0).Value & "")
+        Next i
 
     End Sub
 
