@@ -102,6 +102,42 @@ Module Draw_Dan
 		Call Mk_CWall_Scl()
 		
 	End Sub
+	'-----------------------------------------------------------------------------------
+	'   Public sub Draw_MSK_Line　ー　Draw_MSK が作った模式図を現在の表示範囲で作画
+	'
+	'   線種 Kln.tp　0:実線　2:破線　3:一点鎖線（杭軸）
+	'　戻り値    :Pic                                        作画領域(PictureBox)
+	'-----------------------------------------------------------------------------------
+	Public Sub Draw_MSK_Line(ByVal Pic_bm As System.Drawing.Graphics, ByVal Pic_gm As System.Windows.Forms.PictureBox)
+		
+		Dim i, Gx1, Gy1, Gx2, Gy2 As Integer
+		Dim x1, y1, x2, y2 As Double
+		Dim myPen As New System.Drawing.Pen(System.Drawing.Color.White, 1)
+		
+		Pic_bm.Clear(System.Drawing.Color.Black)
+		For i = 0 To Kln.nl - 1
+			' Draw_MSK が途中で終わると Kln は空（始点＝終点）のまま
+			If Kln.ps(i) = Kln.pe(i) Then Continue For
+			x1 = Kzh.x(Kln.ps(i))
+			y1 = Kzh.y(Kln.ps(i))
+			x2 = Kzh.x(Kln.pe(i))
+			y2 = Kzh.y(Kln.pe(i))
+			'表示範囲内の部分だけを描く
+			If funCal_lsoto(x1, y1, x2, y2, x_min, y_min, x_max, y_max) = 0 Then
+				Select Case Kln.tp(i)
+					Case 2 : myPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+					Case 3 : myPen.DashStyle = System.Drawing.Drawing2D.DashStyle.DashDot
+					Case Else : myPen.DashStyle = System.Drawing.Drawing2D.DashStyle.Solid
+				End Select
+				Call KzToGz(x1, y1, Gx1, Gy1)
+				Call KzToGz(x2, y2, Gx2, Gy2)
+				Pic_bm.DrawLine(myPen, Gx1, Gy1, Gx2, Gy2)
+			End If
+		Next i
+		
+		myPen.Dispose()
+		Pic_gm.Invalidate()
+	End Sub
 	Public Sub Mk_CWall_xy()
 		
 		Dim xc, yc, xg, yg As Double

@@ -1,0 +1,535 @@
+''' <summary>
+''' タブ 8 模式図, 9 計算条件, 10 部分係数, 11 杭補強・補修。
+''' コントロールの添字は Msg_Lst の Disp_Msg_Cal / Disp_Msg_Gnk / Disp_Msg_Hky の Index。
+''' </summary>
+Partial Class frmMain
+
+    '   模式図の拡大・縮小 (frmShindo のグラフと同じ操作)
+    '   Msk_md -1 通常 0 拡大 1 縮小 / Msk_sw -1 通常 0 始点待ち 1 範囲指定中
+    Dim Msk_md, Msk_sw, Msk_xa, Msk_ya, Msk_xb, Msk_yb As Integer
+    Dim Msk_kx, Msk_ky As Double                ' スクロール中の始点（図形座標）
+    Dim Msk_Rvr As Boolean                      ' 指定中の範囲を黄色の枠で表示
+    Dim Msk_bm, Cal_bm As Graphics
+    Dim Hky_bm(3) As Graphics
+
+    Dim Txt_Cal(), Txt_Gnk(), Txt_Hky() As TextBox
+    Dim Opt_Cal(), Opt_Gnk() As RadioButton
+    Dim Chk_Cal(), Chk_Gnk() As CheckBox
+    Dim Cmb_Hky() As ComboBox
+    Dim Fra_Cal(), Fra_Gnk() As GroupBox
+    Dim Grd_Gnk(), Grd_Hky() As AEC_GRID
+
+    '   部分係数 Azk: 荷重 γfa～γfe, 部材 γba・γbb, 構造物 γi の 4 列は要素 (0,0) (0,1) (1,0) (2,0)
+    Private ReadOnly Azk_Tb() As Integer = {0, 4, 8, 12, 16, 26, 30, 34}
+    Private ReadOnly Azk_i() As Integer = {0, 0, 1, 2}
+    Private ReadOnly Azk_j() As Integer = {0, 1, 0, 0}
+    '   杭ごとの補強 (Txt_Hky 13k + j) の表示書式
+    Private ReadOnly Hky_Fmt() As String = {"##0.000", "##0.000", "##0.000", "##0.000", "##0", "##0", "##0", "##0", "##0", "##0", "##0", "##0", "##0.00"}
+
+    Private Sub Init_Page8_11()
+        Dim i As Integer
+
+        InitializePage8_11()
+        Txt_Cal = P811_Ary(Of TextBox)(TabPage09, "Txt_Cal", 6)
+        Opt_Cal = P811_Ary(Of RadioButton)(TabPage09, "Opt_Cal", 17)
+        Chk_Cal = P811_Ary(Of CheckBox)(TabPage09, "Chk_Cal", 3)
+        Fra_Cal = P811_Ary(Of GroupBox)(TabPage09, "Fra_Cal", 11)
+        Txt_Gnk = P811_Ary(Of TextBox)(TabPage10, "Txt_Gnk", 73)
+        Opt_Gnk = P811_Ary(Of RadioButton)(TabPage10, "Opt_Gnk", 9)
+        Chk_Gnk = P811_Ary(Of CheckBox)(TabPage10, "Chk_Gnk", 6)
+        Fra_Gnk = P811_Ary(Of GroupBox)(TabPage10, "Fra_Gnk", 41)
+        Grd_Gnk = New AEC_GRID() {Grd_Gnk00, Grd_Gnk01}
+        Txt_Hky = P811_Ary(Of TextBox)(TabPage11, "Txt_Hky", 55)
+        Cmb_Hky = P811_Ary(Of ComboBox)(TabPage11, "Cmb_Hky", 8)
+        Grd_Hky = New AEC_GRID() {Grd_Hky0, Grd_Hky1, Grd_Hky2}
+
+        For Each t As TextBox In Txt_Cal.Concat(Txt_Gnk).Concat(Txt_Hky)
+            If t IsNot Nothing Then t.TextAlign = HorizontalAlignment.Right
+        Next
+        For i = 0 To 8
+            Cmb_Hky(i).DropDownStyle = ComboBoxStyle.DropDownList
+            Select Case i
+                Case 0, 2, 4 : Cmb_Hky(i).Items.AddRange(New String() {"なし", "ｺﾝｸﾘｰﾄ被覆", "鋼板被覆"})
+                Case 1, 3, 5 : Cmb_Hky(i).Items.AddRange(New String() {"SS400", "SM400", "SM490", "SM490Y"})
+                    '   鉄筋径 No 0～9 (Cal_Hky.Set_Kei)
+                Case Else : Cmb_Hky(i).Items.AddRange(New String() {"D13", "D16", "D19", "D22", "D25", "D29", "D32", "D35", "D38", "D41"})
+            End Select
+        Next
+
+        '   グリッド: 杭ごとの任意点, 疲労・使用限界の波, 杭ごとの腐食しろ
+        P811_Grid(Grd_Cal, PD_MAX + 1, New String() {"杭1列目", "杭2列目", "杭3列目"}, New String() {"##0.000", "##0.000", "##0.000"}, 90)
+        P811_Grid(Grd_Gnk(0), GNM_MAX + 1, New String() {"波高 HD", "有義波高", "砕波影響", "波長SW", "周期 T", "波長 L", "入射角 β", "Hbでの地盤高", "作用回数"},
+                  New String() {"##0.000", "##0.000", "0", "0", "##0.000", "##0.000", "##0.000", "##0.000", "######0"}, 100)
+        P811_Grid(Grd_Gnk(1), 4, New String() {"波高 HD", "有義波高", "砕波影響", "波長SW", "周期 T", "波長 L", "入射角 β", "Hbでの地盤高"},
+                  New String() {"##0.000", "##0.000", "0", "0", "##0.000", "##0.000", "##0.000", "##0.000"}, 100)
+        Grd_Gnk(1).RowHeadersVisible = True
+        Grd_Gnk(1).RowHeadersWidth = 80
+        For i = 0 To 3
+            Grd_Gnk(1).Rows(i).HeaderCell.Value = Choose(i + 1, "H.H.W.L", "H.W.L", "L.W.L", "任意潮位")
+        Next
+        For i = 0 To KUI_MAX
+            P811_Grid(Grd_Hky(i), FSK_MAX + 1, New String() {"上限標高 (m)", "腐食速度 (mm/年)", "防食区分"}, New String() {"0.000", "0.000", "0"}, 100)
+        Next
+
+        '   絵 (frmKuiJuten と同じくビットマップに描く)
+        Msk_bm = P811_Bmp(Pic_Msk)
+        Cal_bm = P811_Bmp(Pic_Cal)
+        Dim Pic() As PictureBox = {Pic_Hky0, Pic_Hky1, Pic_Hky2, Pic_Hky3}
+        For i = 0 To 3
+            Hky_bm(i) = P811_Bmp(Pic(i))
+        Next
+        Msk_md = -1
+        Msk_sw = -1
+
+        Reg_Page(8, Nothing, Nothing, AddressOf Draw_Page08)
+        Reg_Ctl(9, 0, Txt_Cal) : Reg_Ctl(9, 0, Opt_Cal) : Reg_Ctl(9, 0, Chk_Cal) : Reg_Ctl(9, 0, Fra_Cal) : Reg_Ctl(9, 0, Grd_Cal)
+        Reg_Page(9, AddressOf Set_Page09, AddressOf Get_Page09, AddressOf Draw_Page09)
+        Reg_Ctl(10, 0, Txt_Gnk) : Reg_Ctl(10, 0, Opt_Gnk) : Reg_Ctl(10, 0, Chk_Gnk) : Reg_Ctl(10, 0, Fra_Gnk) : Reg_Ctl(10, 0, Grd_Gnk)
+        Reg_Page(10, AddressOf Set_Page10, AddressOf Get_Page10, Nothing)
+        Reg_Ctl(11, 0, Txt_Hky) : Reg_Ctl(11, 0, Cmb_Hky) : Reg_Ctl(11, 0, Chk_Hky00) : Reg_Ctl(11, 0, Grd_Hky)
+        Reg_Page(11, AddressOf Set_Page11, AddressOf Get_Page11, AddressOf Draw_Page11)
+    End Sub
+
+    '---------------------------
+    '   タブ 8 模式図
+    '---------------------------
+    Private Sub Draw_Page08()
+        Msk_sw = -1
+        Msk_Rvr = False
+        Draw_MSK(Msk_bm, Pic_Msk)
+        Draw_MSK_Line(Msk_bm, Pic_Msk)
+    End Sub
+
+    '   模式図を開いた時は画面の入力内容で描き直す
+    Private Sub Tab_Main_Msk(ByVal sender As Object, ByVal e As EventArgs) Handles Tab_Main.SelectedIndexChanged
+        If Tab_Main.SelectedTab Is TabPage08 Then
+            ChkElteniaData()
+            Draw_Page08()
+        End If
+    End Sub
+
+    '   全体表示
+    Private Sub Btn_Msk00_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Msk00.Click
+        Chk_Msk00.Checked = False
+        Chk_Msk01.Checked = False
+        Draw_Page08()
+    End Sub
+
+    '   拡大・縮小（一方を押すと他方は戻る）
+    Private Sub Chk_Msk_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Chk_Msk00.CheckedChanged, Chk_Msk01.CheckedChanged
+        If sender Is Chk_Msk00 And Chk_Msk00.Checked Then Chk_Msk01.Checked = False
+        If sender Is Chk_Msk01 And Chk_Msk01.Checked Then Chk_Msk00.Checked = False
+        Msk_md = If(Chk_Msk00.Checked, 0, If(Chk_Msk01.Checked, 1, -1))
+        Msk_sw = -1
+        Msk_Rvr = False
+        Pic_Msk.Invalidate()
+    End Sub
+
+    '   1 回目の左クリックで始点、2 回目（またはドラッグして離した点）で終点。右クリックで中止
+    Private Sub Pic_Msk_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Pic_Msk.MouseDown
+        If Msk_md < 0 Then Exit Sub
+        If Msk_sw < 1 Then
+            If e.Button <> MouseButtons.Left Then Exit Sub
+            Msk_xa = e.X : Msk_ya = e.Y
+            Msk_xb = e.X : Msk_yb = e.Y
+            Msk_sw = 1
+            Msk_Rvr = True
+        ElseIf e.Button = MouseButtons.Left Then
+            Msk_Zoom(e.X, e.Y)
+        Else
+            Msk_sw = 0
+            Msk_Rvr = False
+            Pic_Msk.Invalidate()
+        End If
+    End Sub
+
+    Private Sub Pic_Msk_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Pic_Msk.MouseUp
+        If Msk_sw = 1 And e.Button = MouseButtons.Left And (Math.Abs(e.X - Msk_xa) > 4 Or Math.Abs(e.Y - Msk_ya) > 4) Then Msk_Zoom(e.X, e.Y)
+    End Sub
+
+    Private Sub Msk_Zoom(ByVal x As Integer, ByVal y As Integer)
+        Msk_sw = 0
+        Msk_Rvr = False
+        If Msk_md = 0 Then
+            Big_Disp(Msk_xa, Msk_ya, x, y, Pic_Msk)
+        Else
+            Small_Disp(Msk_xa, Msk_ya, x, y, Pic_Msk)
+        End If
+        Draw_MSK_Line(Msk_bm, Pic_Msk)
+    End Sub
+
+    Private Sub Pic_Msk_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Pic_Msk.MouseMove
+        If Msk_sw <> 1 Then Exit Sub
+        Msk_xb = e.X
+        Msk_yb = e.Y
+        Pic_Msk.Invalidate()
+    End Sub
+
+    Private Sub Pic_Msk_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Pic_Msk.Paint
+        If Msk_Rvr Then e.Graphics.DrawRectangle(Pens.Yellow, Math.Min(Msk_xa, Msk_xb), Math.Min(Msk_ya, Msk_yb), Math.Abs(Msk_xb - Msk_xa), Math.Abs(Msk_yb - Msk_ya))
+    End Sub
+
+    '   スクロールバーは移動ボタンとして使う（値を 0 に戻す）。横 2:右 3:左, 縦 0:下 1:上
+    Private Sub Sb_Msk_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Sb_H_Msk.ValueChanged, Sb_V_Msk.ValueChanged
+        Dim sb As ScrollBar = sender
+        If sb.Value = 0 Then Exit Sub
+        If Kln.nl > 0 Then
+            If Msk_sw > 0 Then GzToKz(Msk_xa, Msk_ya, Msk_kx, Msk_ky)
+            If sb Is Sb_H_Msk Then
+                Move_Disp(If(sb.Value > 0, 2, 3), Pic_Msk)
+            Else
+                Move_Disp(If(sb.Value > 0, 0, 1), Pic_Msk)
+            End If
+            If Msk_sw > 0 Then KzToGz(Msk_kx, Msk_ky, Msk_xa, Msk_ya)
+            Draw_MSK_Line(Msk_bm, Pic_Msk)
+        End If
+        sb.Value = 0
+    End Sub
+
+    '---------------------------
+    '   タブ 9 計算条件
+    '---------------------------
+    Private Sub Set_Page09()
+        Dim i, k As Integer
+        With Eltenia.cal
+            Txt_Cal(0).Text = Format(.Xb_nre(0), "0.00")
+            Txt_Cal(1).Text = Format(.Xb_nre(1), "0.00")
+            For i = 0 To 3
+                Txt_Cal(2 + i).Text = Format(.Kgb(i), "#0.000")
+                Chk_Cal(i).Checked = (.Ksw(i) <> 0)
+            Next
+            Txt_Cal(6).Text = Format(.jg_Cskd, "#0.0")
+            P811_SetRb(Opt_Cal, 0, .ssw, 2, 1)         ' 1:ピン 2:自由
+            P811_SetRb(Opt_Cal, 2, .ZktlSw, 0, 1)
+            P811_SetRb(Opt_Cal, 4, .cal_ork, 0, 1)
+            P811_SetRb(Opt_Cal, 6, .nre_sw, 0, 1)
+            P811_SetRb(Opt_Cal, 8, .kuijsw(0), 0, 1)
+            P811_SetRb(Opt_Cal, 10, .kuijsw(1), 0, 1)
+            P811_SetRb(Opt_Cal, 12, .nk_sw, 0, 1)
+            P811_SetRb(Opt_Cal, 14, .sw_Cskd, 0, 1)
+            P811_SetRb(Opt_Cal, 16, .sw_Jbk_G, 0, 1)
+        End With
+        For k = 0 To KUI_MAX
+            For i = 0 To PD_MAX
+                Grd_Cal.Rows(i).Cells(k).Value = If(i < Eltenia.pD(k).np, Format(Eltenia.pD(k).Dp(i), "##0.000"), "")
+            Next
+        Next
+    End Sub
+
+    Private Sub Get_Page09()
+        Dim i, k As Integer
+        With Eltenia.cal
+            .Xb_nre(0) = Val(Txt_Cal(0).Text)
+            .Xb_nre(1) = Val(Txt_Cal(1).Text)
+            For i = 0 To 3
+                .Kgb(i) = Val(Txt_Cal(2 + i).Text)
+                .Ksw(i) = If(Chk_Cal(i).Checked, 1, 0)
+            Next
+            .jg_Cskd = Val(Txt_Cal(6).Text)
+            .ssw = P811_GetRb(Opt_Cal, 0, .ssw, 2, 1)
+            .ZktlSw = P811_GetRb(Opt_Cal, 2, .ZktlSw, 0, 1)
+            .cal_ork = P811_GetRb(Opt_Cal, 4, .cal_ork, 0, 1)
+            .nre_sw = P811_GetRb(Opt_Cal, 6, .nre_sw, 0, 1)
+            .kuijsw(0) = P811_GetRb(Opt_Cal, 8, .kuijsw(0), 0, 1)
+            .kuijsw(1) = P811_GetRb(Opt_Cal, 10, .kuijsw(1), 0, 1)
+            .nk_sw = P811_GetRb(Opt_Cal, 12, .nk_sw, 0, 1)
+            .sw_Cskd = P811_GetRb(Opt_Cal, 14, .sw_Cskd, 0, 1)
+            .sw_Jbk_G = P811_GetRb(Opt_Cal, 16, .sw_Jbk_G, 0, 1)
+        End With
+        '   任意点は上から空欄までを取る
+        For k = 0 To KUI_MAX
+            With Eltenia.pD(k)
+                .np = 0
+                Do While .np <= PD_MAX AndAlso P811_Cel(Grd_Cal, .np, k) <> ""
+                    .Dp(.np) = Val(P811_Cel(Grd_Cal, .np, k))
+                    .np = .np + 1
+                Loop
+            End With
+        Next
+    End Sub
+
+    Private Sub Draw_Page09()
+        Draw_KuiRib(Cal_bm, Pic_Cal)
+    End Sub
+
+    '---------------------------
+    '   タブ 10 部分係数
+    '---------------------------
+    Private Sub Set_Page10()
+        Dim i, c As Integer
+        Dim G()(,) As Double = Azk_Ary()
+        For i = 0 To 7
+            For c = 0 To 3
+                Txt_Gnk(Azk_Tb(i) + c).Text = Format(G(i)(Azk_i(c), Azk_j(c)), "#0.000")
+            Next
+        Next
+        For i = 0 To 2
+            Txt_Gnk(20 + i).Text = Format(Eltenia.Azk.Gmc(i), "#0.000")
+            Txt_Gnk(23 + i).Text = Format(Eltenia.Azk.Gms(i), "#0.000")
+        Next
+
+        With Eltenia.GNs
+            Dim v() As Double = {.EpF, .Wlim, .TKsg, .mdK2, .W_C, .Ganmacb, .Betae, .Ganmae, .Cb_C, .Cbr_Ck, .Clim, .C0, .D0, .Dk, .Kk_a, .Ganmasp, .Ganmacl}
+            Dim f() As String = {"0.0000000", "##0.0000", "##0.0", "#0.00", "##0", "0.00", "0.00", "0.00", "##0", "##0", "#0.000", "#0.000", "#0.0", "#0.000", "#0.00", "0.00", "0.00"}
+            For i = 0 To 16
+                Txt_Gnk(50 + i).Text = Format(v(i), f(i))
+            Next
+            '   検討項目 (1:行わない 2:行う): 使用 曲げひび割れ・せん断・塩化物, 終局 曲げ・せん断, 疲労 曲げ・せん断
+            For i = 0 To 6
+                Chk_Gnk(i).Checked = (Choose(i + 1, .sw_sg(0), .sw_sg(1), .sw_sg(2), .sw_eg(0), .sw_eg(1), .sw_hg(0), .sw_hg(1)) = 2)
+            Next
+            P811_SetRb(Opt_Gnk, 0, .SW_CAL, 0, 1)
+            P811_SetRb(Opt_Gnk, 2, .SW_DDCAL, 0, 1)
+            P811_SetRb(Opt_Gnk, 4, .SW_Ckval, 0, 1)
+            P811_SetRb(Opt_Gnk, 6, .SW_DKCAL, 0, 1)
+            P811_SetRb(Opt_Gnk, 8, .sw5, 1, 2)
+            For i = 0 To 3
+                P811_Row(Grd_Gnk(1), i, .hd(i), .hy(i), .sw4(i), .sw1(i), .tt(i), .ll(i), .bt(i), .hb(i))
+            Next
+        End With
+
+        With Eltenia.GNm
+            Txt_Gnk(70).Text = Format(.ram1, "#0.000")
+            Txt_Gnk(71).Text = Format(.ram2, "#0.000")
+            Txt_Gnk(72).Text = Format(.Wl, "#0.000")
+            Txt_Gnk(73).Text = Format(.ram0, "#0.000")
+            For i = 0 To GNM_MAX
+                If i < .np Then
+                    P811_Row(Grd_Gnk(0), i, .hd(i), .hy(i), .sw4(i), .sw1(i), .tt(i), .ll(i), .bt(i), .hb(i), .ni(i))
+                Else
+                    P811_Row(Grd_Gnk(0), i)
+                End If
+            Next
+        End With
+    End Sub
+
+    Private Sub Get_Page10()
+        Dim i, c As Integer
+        Dim v() As Double
+        Dim G()(,) As Double = Azk_Ary()
+        For i = 0 To 7
+            For c = 0 To 3
+                G(i)(Azk_i(c), Azk_j(c)) = Val(Txt_Gnk(Azk_Tb(i) + c).Text)
+            Next
+        Next
+        For i = 0 To 2
+            Eltenia.Azk.Gmc(i) = Val(Txt_Gnk(20 + i).Text)
+            Eltenia.Azk.Gms(i) = Val(Txt_Gnk(23 + i).Text)
+        Next
+
+        With Eltenia.GNs
+            ReDim v(16)
+            For i = 0 To 16
+                v(i) = Val(Txt_Gnk(50 + i).Text)
+            Next
+            .EpF = v(0) : .Wlim = v(1) : .TKsg = v(2) : .mdK2 = v(3) : .W_C = v(4) : .Ganmacb = v(5) : .Betae = v(6) : .Ganmae = v(7)
+            .Cb_C = v(8) : .Cbr_Ck = v(9) : .Clim = v(10) : .C0 = v(11) : .D0 = v(12) : .Dk = v(13) : .Kk_a = v(14) : .Ganmasp = v(15) : .Ganmacl = v(16)
+            .sw_sg(0) = P811_GetChk(Chk_Gnk(0), .sw_sg(0))
+            .sw_sg(1) = P811_GetChk(Chk_Gnk(1), .sw_sg(1))
+            .sw_sg(2) = P811_GetChk(Chk_Gnk(2), .sw_sg(2))
+            .sw_eg(0) = P811_GetChk(Chk_Gnk(3), .sw_eg(0))
+            .sw_eg(1) = P811_GetChk(Chk_Gnk(4), .sw_eg(1))
+            .sw_hg(0) = P811_GetChk(Chk_Gnk(5), .sw_hg(0))
+            .sw_hg(1) = P811_GetChk(Chk_Gnk(6), .sw_hg(1))
+            .SW_CAL = P811_GetRb(Opt_Gnk, 0, .SW_CAL, 0, 1)
+            .SW_DDCAL = P811_GetRb(Opt_Gnk, 2, .SW_DDCAL, 0, 1)
+            .SW_Ckval = P811_GetRb(Opt_Gnk, 4, .SW_Ckval, 0, 1)
+            .SW_DKCAL = P811_GetRb(Opt_Gnk, 6, .SW_DKCAL, 0, 1)
+            .sw5 = P811_GetRb(Opt_Gnk, 8, .sw5, 1, 2)
+            For i = 0 To 3
+                v = P811_Val(Grd_Gnk(1), i)
+                .hd(i) = v(0) : .hy(i) = v(1) : .sw4(i) = v(2) : .sw1(i) = v(3) : .tt(i) = v(4) : .ll(i) = v(5) : .bt(i) = v(6) : .hb(i) = v(7)
+            Next
+        End With
+
+        With Eltenia.GNm
+            .ram1 = Val(Txt_Gnk(70).Text)
+            .ram2 = Val(Txt_Gnk(71).Text)
+            .Wl = Val(Txt_Gnk(72).Text)
+            .ram0 = Val(Txt_Gnk(73).Text)
+            '   疲労の波は上から空欄の行まで
+            .np = 0
+            Do While .np <= GNM_MAX AndAlso P811_Cel(Grd_Gnk(0), .np, 0) <> ""
+                i = .np
+                v = P811_Val(Grd_Gnk(0), i)
+                .hd(i) = v(0) : .hy(i) = v(1) : .sw4(i) = v(2) : .sw1(i) = v(3) : .tt(i) = v(4) : .ll(i) = v(5) : .bt(i) = v(6) : .hb(i) = v(7) : .ni(i) = v(8)
+                .np = .np + 1
+            Loop
+        End With
+    End Sub
+
+    '   Azk の係数表（配列なので書き込みは Eltenia に届く）
+    Private Function Azk_Ary() As Double()(,)
+        With Eltenia.Azk
+            Return New Double()(,) {.Gfa, .Gfb, .Gfc, .Gfd, .Gfe, .Gba, .Gbb, .Gia}
+        End With
+    End Function
+
+    '---------------------------
+    '   タブ 11 杭補強・補修
+    '---------------------------
+    Private Sub Set_Page11()
+        Dim i, j, k As Integer
+        With Eltenia.Hky
+            For k = 0 To KUI_MAX
+                Dim v() As Double = {.Hyoko(k, 0), .Hyoko(k, 1), .m_dEss(k), .H_Jiju(k), .Atsu_C(k), .TK_Num(k), .YkKb(k), .Std_j(k), .Std_h(k), .W_C(k), .Atsu_S(k), .Yst_nd(k), .YstTgn(k)}
+                For j = 0 To 12
+                    Txt_Hky(13 * k + j).Text = Format(v(j), Hky_Fmt(j))
+                Next
+                P811_SetCmb(Cmb_Hky(2 * k), .Hky(k))         ' 0:なし 1:コンクリート 2:鋼板
+                P811_SetCmb(Cmb_Hky(2 * k + 1), .Kzi(k))
+                P811_SetCmb(Cmb_Hky(6 + k), .Kei(k))
+            Next
+            '   スタッド・スリット (0:上部 1:下部)
+            For i = 0 To 1
+                Dim w() As Double = {.TKDan(i), .TKHon(i), .Tb_Up(i), .Tb_Dw(i), .Slt_N(i), .Slt_L(i), .Slt_B(i)}
+                For j = 0 To 6
+                    Txt_Hky(39 + 7 * i + j).Text = Format(w(j), "##0")
+                Next
+            Next
+            Txt_Hky(55).Text = Format(.Std_Kyd, "0.0")
+            Chk_Hky00.Checked = (.sw_C_Kei <> 0)
+        End With
+        '   腐食しろ Fsk2(0, k)
+        For k = 0 To KUI_MAX
+            With Eltenia.Fsk2(0, k)
+                For i = 0 To FSK_MAX
+                    If i < .np Then
+                        P811_Row(Grd_Hky(k), i, .StLv(i), .Dval(i), .Bsyk(i))
+                    Else
+                        P811_Row(Grd_Hky(k), i)
+                    End If
+                Next
+            End With
+        Next
+    End Sub
+
+    Private Sub Get_Page11()
+        Dim i, k As Integer
+        Dim v() As Double
+        With Eltenia.Hky
+            For k = 0 To KUI_MAX
+                ReDim v(12)
+                For i = 0 To 12
+                    v(i) = Val(Txt_Hky(13 * k + i).Text)
+                Next
+                .Hyoko(k, 0) = v(0) : .Hyoko(k, 1) = v(1) : .m_dEss(k) = v(2) : .H_Jiju(k) = v(3) : .Atsu_C(k) = v(4) : .TK_Num(k) = v(5) : .YkKb(k) = v(6)
+                .Std_j(k) = v(7) : .Std_h(k) = v(8) : .W_C(k) = v(9) : .Atsu_S(k) = v(10) : .Yst_nd(k) = v(11) : .YstTgn(k) = v(12)
+                .Hky(k) = P811_GetCmb(Cmb_Hky(2 * k), .Hky(k))
+                .Kzi(k) = P811_GetCmb(Cmb_Hky(2 * k + 1), .Kzi(k))
+                .Kei(k) = P811_GetCmb(Cmb_Hky(6 + k), .Kei(k))
+            Next
+            For i = 0 To 1
+                .TKDan(i) = Val(Txt_Hky(39 + 7 * i).Text) : .TKHon(i) = Val(Txt_Hky(40 + 7 * i).Text)
+                .Tb_Up(i) = Val(Txt_Hky(41 + 7 * i).Text) : .Tb_Dw(i) = Val(Txt_Hky(42 + 7 * i).Text)
+                .Slt_N(i) = Val(Txt_Hky(43 + 7 * i).Text) : .Slt_L(i) = Val(Txt_Hky(44 + 7 * i).Text) : .Slt_B(i) = Val(Txt_Hky(45 + 7 * i).Text)
+            Next
+            .Std_Kyd = Val(Txt_Hky(55).Text)
+            .sw_C_Kei = If(Chk_Hky00.Checked, 1, 0)
+        End With
+        '   腐食しろは上から空欄の行まで
+        For k = 0 To KUI_MAX
+            With Eltenia.Fsk2(0, k)
+                .np = 0
+                Do While .np <= FSK_MAX AndAlso P811_Cel(Grd_Hky(k), .np, 0) <> ""
+                    v = P811_Val(Grd_Hky(k), .np)
+                    .StLv(.np) = v(0) : .Dval(.np) = v(1) : .Bsyk(.np) = v(2)
+                    .np = .np + 1
+                Loop
+            End With
+        Next
+    End Sub
+
+    '   補強位置・断面（補強のある最初の杭: コンクリート被覆は鉄筋本数で分割）・スタッド・スリット
+    Private Sub Draw_Page11()
+        Dim k As Integer = 0
+        Do While k < KUI_MAX AndAlso Cmb_Hky(2 * k).SelectedIndex <= 0
+            k = k + 1
+        Loop
+        If Cmb_Hky(2 * k).SelectedIndex <= 0 Then k = 0
+        Draw_Kui_Hokyo(Hky_bm(0), Pic_Hky0)
+        Draw_Kokan_Keijo(Hky_bm(1), Pic_Hky1, If(Cmb_Hky(2 * k).SelectedIndex = 1, 0, 1), Val(Txt_Hky(13 * k + 5).Text))
+        Draw_Kui_Hokyo_Stad(Hky_bm(2), Pic_Hky2)
+        Draw_Kui_Hokyo_Slit(Hky_bm(3), Pic_Hky3)
+    End Sub
+
+    '---------------------------
+    '   タブ 8～11 の補助
+    '---------------------------
+    '   名前が Pre & 2 桁の添字 のコントロールを添字 0～n の配列に集める（無い添字は Nothing）
+    Private Function P811_Ary(Of T As Control)(ByVal Box As Control, ByVal Pre As String, ByVal n As Integer) As T()
+        Dim a(n) As T
+        Dim c() As Control
+        For i As Integer = 0 To n
+            c = Box.Controls.Find(Pre & Format(i, "00"), True)
+            If c.Length > 0 Then a(i) = c(0)
+        Next
+        Return a
+    End Function
+
+    Private Function P811_Bmp(ByVal Pic As PictureBox) As Graphics
+        Pic.Image = New Bitmap(Pic.ClientRectangle.Width, Pic.ClientRectangle.Height)
+        Return Graphics.FromImage(Pic.Image)
+    End Function
+
+    '   nRow 行のグリッド（列見出し・書式 Fmt は列の Tag にも置く）
+    Private Sub P811_Grid(ByVal Grid As AEC_GRID, ByVal nRow As Integer, ByVal Hd() As String, ByVal Fmt() As String, ByVal Wd As Integer)
+        Dim i As Integer
+        Grid.Set_GridofRowCount_TxtAll(Hd.Length)
+        Grid.RowCount = nRow
+        Grid.RowHeadersVisible = False
+        For i = 0 To Hd.Length - 1
+            Grid.Columns(i).HeaderCell.Value = Hd(i)
+            Grid.Columns(i).Width = Wd
+            Grid.Columns(i).Tag = Fmt(i)
+            Grid.Set_KetaMoji(i, Fmt(i), True)
+        Next
+    End Sub
+
+    '   行 r に値を書く（値が無ければ空欄）
+    Private Sub P811_Row(ByVal Grid As AEC_GRID, ByVal r As Integer, ByVal ParamArray v() As Double)
+        For c As Integer = 0 To Grid.ColumnCount - 1
+            Grid.Rows(r).Cells(c).Value = If(c < v.Length, Format(v(c), Grid.Columns(c).Tag), "")
+        Next
+    End Sub
+
+    Private Function P811_Cel(ByVal Grid As AEC_GRID, ByVal r As Integer, ByVal c As Integer) As String
+        Return Trim(CStr(Grid.Rows(r).Cells(c).Value))
+    End Function
+
+    Private Function P811_Val(ByVal Grid As AEC_GRID, ByVal r As Integer) As Double()
+        Dim v(Grid.ColumnCount - 1) As Double
+        For c As Integer = 0 To Grid.ColumnCount - 1
+            v(c) = Val(P811_Cel(Grid, r, c))
+        Next
+        Return v
+    End Function
+
+    '   2 択のラジオボタン Rb(i), Rb(i+1) = 値 v0, v1（どちらでもない値は両方外す・選択なしは元の値）
+    Private Sub P811_SetRb(ByVal Rb() As RadioButton, ByVal i As Integer, ByVal v As Integer, ByVal v0 As Integer, ByVal v1 As Integer)
+        Rb(i).Checked = (v = v0)
+        Rb(i + 1).Checked = (v = v1)
+    End Sub
+
+    Private Function P811_GetRb(ByVal Rb() As RadioButton, ByVal i As Integer, ByVal v As Integer, ByVal v0 As Integer, ByVal v1 As Integer) As Integer
+        If Rb(i).Checked Then Return v0
+        If Rb(i + 1).Checked Then Return v1
+        Return v
+    End Function
+
+    '   チェック 2:行う / 外すと 1:行わない（未設定の 0 は外したままなら残す）
+    Private Function P811_GetChk(ByVal Chk As CheckBox, ByVal v As Integer) As Integer
+        If Chk.Checked Then Return 2
+        Return If(v = 2, 1, v)
+    End Function
+
+    '   コンボの選択番号 = 値（範囲外の値は未選択で表示し、そのまま残す）
+    Private Sub P811_SetCmb(ByVal Cmb As ComboBox, ByVal v As Integer)
+        Cmb.SelectedIndex = If(v >= 0 And v < Cmb.Items.Count, v, -1)
+    End Sub
+
+    Private Function P811_GetCmb(ByVal Cmb As ComboBox, ByVal v As Integer) As Integer
+        Return If(Cmb.SelectedIndex >= 0, Cmb.SelectedIndex, v)
+    End Function
+
+End Class
