@@ -72,11 +72,11 @@ Partial Class frmMain
         Next
 
         '   絵 (frmKuiJuten と同じくビットマップに描く)
-        Msk_bm = P811_Bmp(Pic_Msk)
-        Cal_bm = P811_Bmp(Pic_Cal)
+        Msk_bm = Pic_Bmp(Pic_Msk)
+        Cal_bm = Pic_Bmp(Pic_Cal)
         Dim Pic() As PictureBox = {Pic_Hky0, Pic_Hky1, Pic_Hky2, Pic_Hky3}
         For i = 0 To 3
-            Hky_bm(i) = P811_Bmp(Pic(i))
+            Hky_bm(i) = Pic_Bmp(Pic(i))
         Next
         Msk_md = -1
         Msk_sw = -1
@@ -98,14 +98,6 @@ Partial Class frmMain
         Msk_Rvr = False
         Draw_MSK(Msk_bm, Pic_Msk)
         Draw_MSK_Line(Msk_bm, Pic_Msk)
-    End Sub
-
-    '   模式図を開いた時は画面の入力内容で描き直す
-    Private Sub Tab_Main_Msk(ByVal sender As Object, ByVal e As EventArgs) Handles Tab_Main.SelectedIndexChanged
-        If Tab_Main.SelectedTab Is TabPage08 Then
-            ChkElteniaData()
-            Draw_Page08()
-        End If
     End Sub
 
     '   全体表示
@@ -465,11 +457,6 @@ Partial Class frmMain
             If c.Length > 0 Then a(i) = c(0)
         Next
         Return a
-    End Function
-
-    Private Function P811_Bmp(ByVal Pic As PictureBox) As Graphics
-        Pic.Image = New Bitmap(Pic.ClientRectangle.Width, Pic.ClientRectangle.Height)
-        Return Graphics.FromImage(Pic.Image)
     End Function
 
     '   nRow 行のグリッド（列見出し・書式 Fmt は列の Tag にも置く）

@@ -53,6 +53,18 @@ Public Class frmMain
         Next
     End Sub
 
+    '   タブを開いた時は他のタブの入力を反映して表示し直す (杭本数など他のタブの値を使うタブがある)
+    Private Sub Tab_Main_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tab_Main.SelectedIndexChanged
+        Dim tn As Integer = Tab_Main.SelectedIndex
+        Dim d As Integer = FState.Dirty
+        ChkElteniaData()
+        Loading = True
+        If Pg_Set(tn) IsNot Nothing Then Pg_Set(tn)()
+        Loading = False
+        If Pg_Draw(tn) IsNot Nothing Then Pg_Draw(tn)()
+        FState.Dirty = d
+    End Sub
+
     Private Sub Ctl_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim ti() As Integer = Ctl_Tab(CType(sender, Control))
         Lbl_Msg.Text = Disp_Msg(sender, ti(0), ti(1))
