@@ -63,6 +63,7 @@ Partial Class frmMain
         Me.Opt_Cal16 = New System.Windows.Forms.RadioButton
         Me.Opt_Cal17 = New System.Windows.Forms.RadioButton
         Me.Pic_Cal = New System.Windows.Forms.PictureBox
+        Me.Grd_Kto = New VELNONIA.AEC_GRID
         Me.Tab_Gnk = New System.Windows.Forms.TabControl
         Me.Tab_Gnk0 = New System.Windows.Forms.TabPage
         Me.Tab_Gnk1 = New System.Windows.Forms.TabPage
@@ -307,6 +308,7 @@ Partial Class frmMain
         Me.Lbl_Hky31 = New System.Windows.Forms.Label
         Me.Grd_Hky2 = New VELNONIA.AEC_GRID
         CType(Me.Grd_Cal, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Grd_Kto, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Grd_Gnk01, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Grd_Gnk00, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Grd_Hky0, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -393,6 +395,7 @@ Partial Class frmMain
         Me.Tab_Cal2.Controls.Add(Me.Fra_Cal10)
         Me.Tab_Cal2.Controls.Add(Me.Fra_Cal11)
         Me.Tab_Cal2.Controls.Add(Me.Pic_Cal)
+        Me.Tab_Cal2.Controls.Add(Me.Grd_Kto)
         Me.Tab_Cal2.Name = "Tab_Cal2"
         Me.Tab_Cal2.UseVisualStyleBackColor = True
         Me.Tab_Cal2.TabIndex = 2
@@ -653,6 +656,10 @@ Partial Class frmMain
         Me.Pic_Cal.Name = "Pic_Cal"
         Me.Pic_Cal.Size = New System.Drawing.Size(250, 310)
         Me.Pic_Cal.TabIndex = 3
+        Me.Grd_Kto.Location = New System.Drawing.Point(8, 326)
+        Me.Grd_Kto.Name = "Grd_Kto"
+        Me.Grd_Kto.Size = New System.Drawing.Size(396, 300)
+        Me.Grd_Kto.TabIndex = 4
         'TabPage10 の中
         Me.Tab_Gnk.Controls.Add(Me.Tab_Gnk0)
         Me.Tab_Gnk.Controls.Add(Me.Tab_Gnk1)
@@ -1902,6 +1909,7 @@ Partial Class frmMain
         Me.Grd_Hky2.Size = New System.Drawing.Size(303, 386)
         Me.Grd_Hky2.TabIndex = 2
         CType(Me.Grd_Cal, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Grd_Kto, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Grd_Gnk01, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Grd_Gnk00, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Grd_Hky0, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1967,6 +1975,7 @@ Partial Class frmMain
     Friend WithEvents Opt_Cal16 As System.Windows.Forms.RadioButton
     Friend WithEvents Opt_Cal17 As System.Windows.Forms.RadioButton
     Friend WithEvents Pic_Cal As System.Windows.Forms.PictureBox
+    Friend WithEvents Grd_Kto As VELNONIA.AEC_GRID
     Friend WithEvents Tab_Gnk As System.Windows.Forms.TabControl
     Friend WithEvents Tab_Gnk0 As System.Windows.Forms.TabPage
     Friend WithEvents Tab_Gnk1 As System.Windows.Forms.TabPage

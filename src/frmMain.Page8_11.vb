@@ -25,6 +25,10 @@ Partial Class frmMain
     Private ReadOnly Azk_j() As Integer = {0, 1, 0, 0}
     '   杭ごとの補強 (Txt_Hky 13k + j) の表示書式
     Private ReadOnly Hky_Fmt() As String = {"##0.000", "##0.000", "##0.000", "##0.000", "##0", "##0", "##0", "##0", "##0", "##0", "##0", "##0", "##0.00"}
+    '   杭頭部の計算データ Grd_Kto（行 = Kto_Fld の項目, 列 = 杭）の見出しと書式 (SaveFileAs の杭ごとの行)
+    Private ReadOnly Kto_Hd() As String = {"ktlog", "y_sw", "押し込み有効高 (m)", "引き抜き有効高 (m)", "押し抜き鉄筋比", "引き抜き鉄筋比", "鉄筋比",
+                                           "有効高さ", "せん断抵抗面積", "リブ種類", "リブ枚数", "プレート長 (mm)", "プレート幅 (mm)", "リブ板厚 (mm)"}
+    Private ReadOnly Kto_Fmt() As String = {"0", "0", "#0.000", "#0.000", "#0.0000000", "#0.0000000", "#0.0000000", "#0.000", "#0.000", "0", "0", "###0.0", "###0.0", "###0.0"}
 
     Private Sub Init_Page8_11()
         Dim i As Integer
@@ -70,6 +74,13 @@ Partial Class frmMain
         For i = 0 To KUI_MAX
             P811_Grid(Grd_Hky(i), FSK_MAX + 1, New String() {"上限標高 (m)", "腐食速度 (mm/年)", "防食区分"}, New String() {"0.000", "0.000", "0"}, 100)
         Next
+        P811_Grid(Grd_Kto, Kto_Hd.Length, New String() {"杭1列目", "杭2列目", "杭3列目"}, New String() {"0", "0", "0"}, 80)
+        Grd_Kto.RowHeadersVisible = True
+        Grd_Kto.RowHeadersWidth = 150
+        For i = 0 To Kto_Hd.Length - 1
+            Grd_Kto.Rows(i).HeaderCell.Value = Kto_Hd(i)
+            For k As Integer = 0 To KUI_MAX : Grd_Kto.Set_KetaMoji(k, i, Kto_Fmt(i), True) : Next
+        Next
 
         '   絵 (frmKuiJuten と同じくビットマップに描く)
         Msk_bm = Pic_Bmp(Pic_Msk)
@@ -82,7 +93,7 @@ Partial Class frmMain
         Msk_sw = -1
 
         Reg_Page(8, Nothing, Nothing, AddressOf Draw_Page08)
-        Reg_Ctl(9, 0, Txt_Cal) : Reg_Ctl(9, 0, Opt_Cal) : Reg_Ctl(9, 0, Chk_Cal) : Reg_Ctl(9, 0, Fra_Cal) : Reg_Ctl(9, 0, Grd_Cal)
+        Reg_Ctl(9, 0, Txt_Cal) : Reg_Ctl(9, 0, Opt_Cal) : Reg_Ctl(9, 0, Chk_Cal) : Reg_Ctl(9, 0, Fra_Cal) : Reg_Ctl(9, 0, Grd_Cal, Grd_Kto)
         Reg_Page(9, AddressOf Set_Page09, AddressOf Get_Page09, AddressOf Draw_Page09)
         Reg_Ctl(10, 0, Txt_Gnk) : Reg_Ctl(10, 0, Opt_Gnk) : Reg_Ctl(10, 0, Chk_Gnk) : Reg_Ctl(10, 0, Fra_Gnk) : Reg_Ctl(10, 0, Grd_Gnk)
         Reg_Page(10, AddressOf Set_Page10, AddressOf Get_Page10, Nothing)
@@ -205,6 +216,9 @@ Partial Class frmMain
             For i = 0 To PD_MAX
                 Grd_Cal.Rows(i).Cells(k).Value = If(i < Eltenia.pD(k).np, Format(Eltenia.pD(k).Dp(i), "##0.000"), "")
             Next
+            For i = 0 To Kto_Hd.Length - 1
+                Grd_Kto.Rows(i).Cells(k).Value = Format(Kto_Fld()(i).GetValue(k), Kto_Fmt(i))
+            Next
         Next
     End Sub
 
@@ -237,8 +251,19 @@ Partial Class frmMain
                     .np = .np + 1
                 Loop
             End With
+            For i = 0 To Kto_Hd.Length - 1
+                Dim a As Array = Kto_Fld()(i)
+                a.SetValue(Convert.ChangeType(Val(P811_Cel(Grd_Kto, i, k)), a.GetType().GetElementType()), k)
+            Next
         Next
     End Sub
+
+    '   Grd_Kto の行の項目（Integer と Double の配列）
+    Private Function Kto_Fld() As Array()
+        With Eltenia.kus
+            Return New Array() {.ktlog, .y_sw, .se, .sf, .sh, .si, .TKN_hi, .YK_Tks, .SDN_As, .Lib_vl, .Lib_Nm, .Lib_Pt, .Lib_Hb, .Lib_At}
+        End With
+    End Function
 
     Private Sub Draw_Page09()
         Draw_KuiRib(Cal_bm, Pic_Cal)

@@ -122,7 +122,9 @@ Public Class Page8_11Tests
                 .Xb_nre(1) = 2.5 : .Kgb(3) = 1.25 : .jg_Cskd = 6.5 : .Ksw(2) = 1
             End With
             Eltenia.pD(1).np = 2 : Eltenia.pD(1).Dp(0) = -3.5 : Eltenia.pD(1).Dp(1) = -7
+            Eltenia.kus.sh(1) = 0.0123456
             f.Set_ElteniaData()
+            Assert.Equal("0.0123456", f.Grd_Kto.Rows(4).Cells(1).Value)     ' 押し抜き鉄筋比
             Assert.True(f.Opt_Cal01.Checked)                ' 1:ピン → ヒンジ
             Assert.True(f.Opt_Cal07.Checked And f.Opt_Cal11.Checked And f.Opt_Cal17.Checked)
             Assert.False(f.Opt_Cal04.Checked Or f.Opt_Cal05.Checked)
@@ -142,6 +144,7 @@ Public Class Page8_11Tests
             f.Chk_Cal03.Checked = True
             f.Grd_Cal.Rows(2).Cells(1).Value = "-9.5"
             f.Grd_Cal.Rows(0).Cells(2).Value = "1"
+            f.Grd_Kto.Rows(10).Cells(2).Value = "4"                          ' リブ枚数
             Assert.Equal(-1, CInt(FState.Dirty))
             f.ChkElteniaData()
             With Eltenia.cal
@@ -155,6 +158,7 @@ Public Class Page8_11Tests
             Assert.Equal(3, Eltenia.pD(1).np)
             Assert.Equal(-9.5, Eltenia.pD(1).Dp(2))
             Assert.Equal(1, Eltenia.pD(2).np)
+            Assert.Equal(4, Eltenia.kus.Lib_Nm(2))
 
             Assert.Equal("打込鋼管での杭先端N値の設定方法を指定します", Hint(f, f.Opt_Cal13))
             Assert.Equal("杭頭部の結合計算で使用する部材係数を入力します", Hint(f, f.Txt_Cal05))

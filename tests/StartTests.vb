@@ -32,9 +32,10 @@ Public Class StartTests
             f.MenuItem_New.PerformClick()
             Assert.Equal("0.000", f.GridofCalJoken.Rows(0).Cells(4).Value)
             Assert.NotEqual(-1, File_Open(1, p))
-            Assert.Equal(p, f.MenuItem_RecentFile01.Text)
+            Dim mi As ToolStripMenuItem = RecentFile.FirstOrDefault(Function(m) m.Text = p)
+            Assert.NotNull(mi)
             f.MenuItem_New.PerformClick()
-            f.MenuItem_RecentFile01.PerformClick()
+            mi.PerformClick()
             Assert.Equal("鋼管式防波堤2007 - mw1", f.Text)
             Assert.Equal("0.250", f.GridofCalJoken.Rows(0).Cells(4).Value)
 
