@@ -272,7 +272,7 @@ Partial Public Class frmRslt
 
         ' The size is summed from headers, columns and all three rows before any row is hidden, so
         ' hidden rows still take space. With nine columns the width is 50 + 9×57 = 563 and the
-        ' height is 48 + 3×16 = 96.
+        ' height is 48 + 3×19 = 105. Under Mono a cell lower than 19 px shows no text.
         Dim gridHeight As Single = Grid.ColumnHeadersHeight
         Dim gridWidth As Single = Grid.RowHeadersWidth
         Dim colNo, rowNo, kuiNo, hideNo As Integer
@@ -281,7 +281,7 @@ Partial Public Class frmRslt
             gridWidth += Grid.Columns(colNo).Width
         Next
         For rowNo = 0 To Grid.RowCount - 1
-            Grid.Rows(rowNo).Height = 16
+            Grid.Rows(rowNo).Height = 19
             gridHeight += Grid.Rows(rowNo).Height
             Grid.Rows(rowNo).HeaderCell.Value = CStr(rowNo + 1) & "列目"
         Next
