@@ -3,24 +3,6 @@
 ''' </summary>
 Public Class Page0_3Tests
 
-    Private Shared Function Start() As frmMain
-        Ui.StartAutoClose()
-        Dim f As frmMain = Global.VELNONIA.My.MyProject.Forms.frmMain
-        f.Show()
-        Return f
-    End Function
-
-    Private Shared Sub Finish()
-        Global.VELNONIA.My.MyProject.Forms.frmMain = Nothing
-    End Sub
-
-    Private Shared Function Img(ByVal p As PictureBox) As Byte()
-        Using ms As New System.IO.MemoryStream
-            p.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
-            Return ms.ToArray()
-        End Using
-    End Function
-
     <Fact>
     Public Sub Page0ShowsHintsAndTakesBackConditionsAndPartialFactors()
         Dim f As frmMain = Start()

@@ -3,24 +3,6 @@
 ''' </summary>
 Public Class Page4_7Tests
 
-    Private Shared Function Start() As frmMain
-        Ui.StartAutoClose()
-        Dim f As frmMain = Global.VELNONIA.My.MyProject.Forms.frmMain
-        f.Show()
-        Return f
-    End Function
-
-    Private Shared Sub Finish()
-        Global.VELNONIA.My.MyProject.Forms.frmMain = Nothing
-    End Sub
-
-    Private Shared Function Img(ByVal p As PictureBox) As Byte()
-        Using ms As New System.IO.MemoryStream
-            p.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
-            Return ms.ToArray()
-        End Using
-    End Function
-
     '   開いた画面 T が見えたら act を 1 回行う（ShowDialog の前に仕掛ける）
     Private Shared Sub On_Dialog(Of T As Form)(ByVal act As Action(Of T))
         Dim tm As New Timer With {.Interval = 100}

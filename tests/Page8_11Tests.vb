@@ -1,16 +1,7 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' メイン画面のタブ 8 模式図, 9 計算条件, 10 部分係数, 11 杭補強・補修: Eltenia と画面の受け渡し, 絵, ヒント。
 ''' </summary>
 Public Class Page8_11Tests
-
-    Private Shared Function Open_Main() As frmMain
-        Ui.StartAutoClose()
-        Dim f As frmMain = Global.VELNONIA.My.MyProject.Forms.frmMain
-        f.Show()
-        Return f
-    End Function
 
     '   保護メソッド (OnMouseDown, OnEnter) を呼んで操作を真似る
     Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
@@ -54,7 +45,7 @@ Public Class Page8_11Tests
 
     <Fact>
     Public Sub DiagramDrawsTheSectionThenZoomsAndScrolls()
-        Dim f As frmMain = Open_Main()
+        Dim f As frmMain = Start()
         Dim gx, gy, gx2, gy2 As Integer
         Try
             '   矢板式 (bsw=1) で上部工 x 0～6, 標高 2～5, 鉛直杭 1 本 (x=3, 径 1m, 杭頭 3, 先端 -12)
@@ -115,7 +106,7 @@ Public Class Page8_11Tests
 
     <Fact>
     Public Sub CalculationConditionsShowAndSaveBothWays()
-        Dim f As frmMain = Open_Main()
+        Dim f As frmMain = Start()
         Try
             With Eltenia.cal
                 .ssw = 1 : .nre_sw = 1 : .kuijsw(1) = 1 : .sw_Jbk_G = 1 : .cal_ork = 5
@@ -171,7 +162,7 @@ Public Class Page8_11Tests
 
     <Fact>
     Public Sub PartialFactorsShowAndSaveBothWays()
-        Dim f As frmMain = Open_Main()
+        Dim f As frmMain = Start()
         Try
             With Eltenia
                 .Azk.Gfa(0, 1) = 1.1 : .Azk.Gfe(2, 0) = 1.25 : .Azk.Gms(1) = 1.05 : .Azk.Gia(1, 0) = 1.2
@@ -230,7 +221,7 @@ Public Class Page8_11Tests
 
     <Fact>
     Public Sub ReinforcementShowsDrawsAndSavesBothWays()
-        Dim f As frmMain = Open_Main()
+        Dim f As frmMain = Start()
         Try
             With Eltenia.Hky
                 .Hky(1) = 2 : .Kzi(1) = 2 : .Kei(0) = 22 : .Kei(2) = 3 : .Hyoko(1, 1) = -1.5 : .YstTgn(1) = 0.75

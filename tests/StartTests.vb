@@ -2,9 +2,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub MainWindowStartsInEvaluationMode()
-        Ui.StartAutoClose()
-        Dim f As frmMain = Global.VELNONIA.My.MyProject.Forms.frmMain
-        f.Show()
+        Dim f As frmMain = Start()
         Try
             Assert.Equal("鋼管式防波堤2007 - 無題", f.Text)
             Assert.Contains("評価版", Ui.Captions)
@@ -14,17 +12,15 @@ Public Class StartTests
             Assert.Equal(ELTENIA_PATH, System.IO.Directory.GetCurrentDirectory())
             Assert.Equal(1, Eltenia.kjk.k_n)   ' 新規作成のひな形
         Finally
-            Global.VELNONIA.My.MyProject.Forms.frmMain = Nothing
+            Finish()
         End Try
     End Sub
 
     '   ライセンス確認の後 (SP_MODE = 1) から: 新規作成・開く・最近使ったファイル・終了時の保存確認
     <Fact>
     Public Sub FileMenuOpensListsRecentAndAsksToSaveOnExit()
-        Ui.StartAutoClose()
-        Dim f As frmMain = Global.VELNONIA.My.MyProject.Forms.frmMain
+        Dim f As frmMain = Start()
         Dim p As String = System.IO.Path.GetTempPath() & "mw1.ws3"
-        f.Show()
         Try
             SP_MODE = 1 : Sp_Pro_Menu_Check()
             Eltenia.snd.khData = 0.25
@@ -47,7 +43,7 @@ Public Class StartTests
             Assert.True(f.Visible)
         Finally
             SP_MODE = -1
-            Global.VELNONIA.My.MyProject.Forms.frmMain = Nothing
+            Finish()
         End Try
     End Sub
 

@@ -20,6 +20,26 @@ Public Module Ui
         End If
     End Sub
 
+    '   メイン画面を既定インスタンスで開く / 閉じて破棄する
+    Public Function Start() As frmMain
+        StartAutoClose()
+        Dim f As frmMain = Global.VELNONIA.My.MyProject.Forms.frmMain
+        f.Show()
+        Return f
+    End Function
+
+    Public Sub Finish()
+        Global.VELNONIA.My.MyProject.Forms.frmMain = Nothing
+    End Sub
+
+    '   PictureBox の絵 (PNG)
+    Public Function Img(ByVal p As PictureBox) As Byte()
+        Using ms As New System.IO.MemoryStream
+            p.Image.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
+            Return ms.ToArray()
+        End Using
+    End Function
+
     Private Sub Tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Tmr.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.Modal AndAlso f.GetType().Assembly Is GetType(Form).Assembly Then
