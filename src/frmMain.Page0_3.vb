@@ -38,7 +38,7 @@ Partial Class frmMain
         Reg_Ctl(3, 0, Txt_Cwl) : Reg_Ctl(3, 0, Opt_Cwl) : Reg_Ctl(3, 0, Chk_Cwl00)
         Reg_Ctl(3, 0, Grp_Cwl00, Grp_Cwl01, Grp_Cwl02, Grp_Cwl03, Grp_Cwl04, Grp_Cwl05, Grp_Cwl06, Grp_Cwl07, Grp_Cwl08, Grp_Cwl09, Grp_Cwl10, Grp_Cwl11)
 
-        Set_Grid_P03(Grid_Nami, Nami_Hd.Length, 76, "#0.000", "H.H.W.L", "H.W.L", "L.W.L", "任意潮位")
+        Set_Grid_Cols(Grid_Nami, Nami_Hd.Length, 40, "H.H.W.L|H.W.L|L.W.L|任意潮位", "#0.000", 76)
         Grid_Nami.RowHeadersWidth = 320
         For r As Integer = 0 To Nami_Hd.Length - 1
             Grid_Nami.Rows(r).HeaderCell.Value = Nami_Hd(r)
@@ -46,9 +46,8 @@ Partial Class frmMain
                 For i As Integer = 0 To 3 : Grid_Nami.Set_KetaMoji(i, r, "0", True) : Next
             End If
         Next
-        Set_Grid_P03(Grid_Tkj, KJU_MAX + 1, 88, "##0.000", "上端標高 (m)", "上端荷重", "下端標高 (m)", "下端荷重")
-        Set_Grid_P03(Grid_Jbk, JBK_MAX + 1, 80, "#0.000", "x (m)", "y (m)")
-
+        Set_Grid_Cols(Grid_Tkj, KJU_MAX + 1, 40, "上端標高 (m)|上端荷重|下端標高 (m)|下端荷重", "##0.000", 88)
+        Set_Grid_Cols(Grid_Jbk, JBK_MAX + 1, 40, "x (m)|y (m)", "#0.000", 80)
         For Each p As PictureBox In {Pic_Khn, Pic_Nami, Pic_Tkj, Pic_Jbk, Pic_Cwl}
             p.Image = New Bitmap(p.ClientRectangle.Width, p.ClientRectangle.Height)
         Next
@@ -70,35 +69,6 @@ Partial Class frmMain
     End Sub
 
     '   数値の表: 列の見出し・幅・書式と行数（行見出しは行番号）
-    Private Sub Set_Grid_P03(ByVal Grid As AEC_GRID, ByVal nRow As Integer, ByVal w As Integer, ByVal fmt As String, ByVal ParamArray hd() As String)
-        Grid.Set_GridofRowCount_TxtAll(hd.Length)
-        Grid.RowCount = nRow
-        Grid.RowHeadersWidth = 40
-        For i As Integer = 0 To hd.Length - 1
-            Grid.Columns(i).HeaderCell.Value = hd(i)
-            Grid.Columns(i).Width = w
-            Grid.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
-            Grid.Set_KetaMoji(i, fmt, True)
-        Next
-        For i As Integer = 0 To nRow - 1
-            Grid.Rows(i).HeaderCell.Value = CStr(i + 1)
-        Next
-    End Sub
-
-    '   ラジオボタン Opt(s)～Opt(s+n-1) の v 番目を選ぶ / 選ばれている番目（無ければ v のまま）
-    Private Sub Set_Opt(ByVal Opt() As RadioButton, ByVal s As Integer, ByVal n As Integer, ByVal v As Integer)
-        For i As Integer = 0 To n - 1
-            Opt(s + i).Checked = (i = v)
-        Next
-    End Sub
-
-    Private Function Get_Opt(ByVal Opt() As RadioButton, ByVal s As Integer, ByVal n As Integer, ByVal v As Integer) As Integer
-        For i As Integer = 0 To n - 1
-            If Opt(s + i).Checked Then Return i
-        Next
-        Return v
-    End Function
-
     '   入力途中の値で作画できない時は前の絵のまま
     Private Sub Try_Draw(ByVal d As PageProc)
         Try

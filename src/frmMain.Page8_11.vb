@@ -61,20 +61,18 @@ Partial Class frmMain
         Next
 
         '   グリッド: 杭ごとの任意点, 疲労・使用限界の波, 杭ごとの腐食しろ
-        P811_Grid(Grd_Cal, PD_MAX + 1, New String() {"杭1列目", "杭2列目", "杭3列目"}, New String() {"##0.000", "##0.000", "##0.000"}, 90)
-        P811_Grid(Grd_Gnk(0), GNM_MAX + 1, New String() {"波高 HD", "有義波高", "砕波影響", "波長SW", "周期 T", "波長 L", "入射角 β", "Hbでの地盤高", "作用回数"},
-                  New String() {"##0.000", "##0.000", "0", "0", "##0.000", "##0.000", "##0.000", "##0.000", "######0"}, 100)
-        P811_Grid(Grd_Gnk(1), 4, New String() {"波高 HD", "有義波高", "砕波影響", "波長SW", "周期 T", "波長 L", "入射角 β", "Hbでの地盤高"},
-                  New String() {"##0.000", "##0.000", "0", "0", "##0.000", "##0.000", "##0.000", "##0.000"}, 100)
+        Set_Grid_Cols(Grd_Cal, PD_MAX + 1, 0, "杭1列目|杭2列目|杭3列目", "##0.000", 90)
+        Set_Grid_Cols(Grd_Gnk(0), GNM_MAX + 1, 0, "波高 HD|有義波高|砕波影響|波長SW|周期 T|波長 L|入射角 β|Hbでの地盤高|作用回数", "##0.000|##0.000|0|0|##0.000|##0.000|##0.000|##0.000|######0", 100)
+        Set_Grid_Cols(Grd_Gnk(1), 4, 0, "波高 HD|有義波高|砕波影響|波長SW|周期 T|波長 L|入射角 β|Hbでの地盤高", "##0.000|##0.000|0|0|##0.000|##0.000|##0.000|##0.000", 100)
         Grd_Gnk(1).RowHeadersVisible = True
         Grd_Gnk(1).RowHeadersWidth = 80
         For i = 0 To 3
             Grd_Gnk(1).Rows(i).HeaderCell.Value = Choose(i + 1, "H.H.W.L", "H.W.L", "L.W.L", "任意潮位")
         Next
         For i = 0 To KUI_MAX
-            P811_Grid(Grd_Hky(i), FSK_MAX + 1, New String() {"上限標高 (m)", "腐食速度 (mm/年)", "防食区分"}, New String() {"0.000", "0.000", "0"}, 100)
+            Set_Grid_Cols(Grd_Hky(i), FSK_MAX + 1, 0, "上限標高 (m)|腐食速度 (mm/年)|防食区分", "0.000|0.000|0", 100)
         Next
-        P811_Grid(Grd_Kto, Kto_Hd.Length, New String() {"杭1列目", "杭2列目", "杭3列目"}, New String() {"0", "0", "0"}, 80)
+        Set_Grid_Cols(Grd_Kto, Kto_Hd.Length, 0, "杭1列目|杭2列目|杭3列目", "0", 80)
         Grd_Kto.RowHeadersVisible = True
         Grd_Kto.RowHeadersWidth = 150
         For i = 0 To Kto_Hd.Length - 1
@@ -483,20 +481,6 @@ Partial Class frmMain
         Next
         Return a
     End Function
-
-    '   nRow 行のグリッド（列見出し・書式 Fmt は列の Tag にも置く）
-    Private Sub P811_Grid(ByVal Grid As AEC_GRID, ByVal nRow As Integer, ByVal Hd() As String, ByVal Fmt() As String, ByVal Wd As Integer)
-        Dim i As Integer
-        Grid.Set_GridofRowCount_TxtAll(Hd.Length)
-        Grid.RowCount = nRow
-        Grid.RowHeadersVisible = False
-        For i = 0 To Hd.Length - 1
-            Grid.Columns(i).HeaderCell.Value = Hd(i)
-            Grid.Columns(i).Width = Wd
-            Grid.Columns(i).Tag = Fmt(i)
-            Grid.Set_KetaMoji(i, Fmt(i), True)
-        Next
-    End Sub
 
     '   行 r に値を書く（値が無ければ空欄）
     Private Sub P811_Row(ByVal Grid As AEC_GRID, ByVal r As Integer, ByVal ParamArray v() As Double)

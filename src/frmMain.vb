@@ -254,4 +254,46 @@ Public Class frmMain
         Next
     End Sub
 
+    '   ----- タブの画面で共通の部品 -----
+
+    ''' <summary>
+    ''' 入力表の列: 見出し Hd・書式 Fm は "|" 区切り (書式 "" は文字列, 書式が 1 つなら全列に)。
+    ''' 書式は列の Tag にも置く。行見出しの幅 hw = 0 は行見出しなし, それ以外は行番号を出す。
+    ''' </summary>
+    Private Sub Set_Grid_Cols(ByVal g As AEC_GRID, ByVal nRow As Integer, ByVal hw As Integer, ByVal Hd As String, ByVal Fm As String, ByVal w As Integer)
+        Dim h() As String = Hd.Split("|"c), f() As String = Fm.Split("|"c)
+        Dim i As Integer
+        g.Set_GridofRowCount_TxtAll(h.Length)
+        g.RowCount = nRow
+        g.ColumnHeadersHeight = 34
+        If hw = 0 Then g.RowHeadersVisible = False Else g.RowHeadersWidth = hw
+        For i = 0 To h.Length - 1
+            g.Columns(i).HeaderText = h(i)
+            g.Columns(i).Width = w
+            g.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
+            g.Columns(i).Tag = f(Math.Min(i, f.Length - 1))
+            If g.Columns(i).Tag <> "" Then g.Set_KetaMoji(i, g.Columns(i).Tag, True)
+        Next
+        For i = 0 To nRow - 1 : g.Rows(i).HeaderCell.Value = CStr(i + 1) : Next
+    End Sub
+
+    '   ラジオボタン Opt(s)～Opt(s+n-1) の v 番目を選ぶ / 選ばれている番目（無ければ v のまま）
+    Private Sub Set_Opt(ByVal Opt() As RadioButton, ByVal s As Integer, ByVal n As Integer, ByVal v As Integer)
+        For i As Integer = 0 To n - 1
+            Opt(s + i).Checked = (i = v)
+        Next
+    End Sub
+
+    Private Function Get_Opt(ByVal Opt() As RadioButton, ByVal s As Integer, ByVal n As Integer, ByVal v As Integer) As Integer
+        For i As Integer = 0 To n - 1
+            If Opt(s + i).Checked Then Return i
+        Next
+        Return v
+    End Function
+
+    Private Function Pic_Bmp(ByVal p As PictureBox) As Graphics
+        p.Image = New Bitmap(p.ClientRectangle.Width, p.ClientRectangle.Height)
+        Return Graphics.FromImage(p.Image)
+    End Function
+
 End Class
