@@ -25,11 +25,11 @@ Module FILE_IO_CW
     Private Const FW As Integer = 15                '項目の桁数
 
     '　行 d の項目 k
-    Private Function Fd(ByVal d As String, ByVal k As Integer) As Double
+    Friend Function Fd(ByVal d As String, ByVal k As Integer) As Double
         Return Val(Mid(d, k * FW + 1, FW))
     End Function
 
-    Private Function ReadSik(ByVal name As String) As String()
+    Friend Function ReadSik(ByVal name As String) As String()
         Return System.IO.File.ReadAllLines(name, System.Text.Encoding.GetEncoding("Shift-JIS"))
     End Function
 

@@ -18,19 +18,14 @@
 '-----------------------------------------------------------------------
 Module FILE_IO_Hk
 
-    Private Const FW As Integer = 15                '項目の桁数
-
-    '　行 d の項目 k
-    Private Function Fd(ByVal d As String, ByVal k As Integer) As Double
-        Return Val(Mid(d, k * FW + 1, FW))
-    End Function
+    '   項目の読み方・ファイルの読込みは FILE_IO_CW と同じ (Fd, ReadSik)
 
     '　HKY_KG.SIK → HkyKhn   戻り値 0:読込済 1:なし/不正
     Public Function OpenFile_Hky_kg(ByVal name As String) As Integer
         Dim s() As String
         Dim i As Integer
         Try
-            s = System.IO.File.ReadAllLines(name, System.Text.Encoding.GetEncoding("Shift-JIS"))
+            s = ReadSik(name)
             HkyKhn = New Hky_Shgn_Data
             HkyKhn.Init()
             With HkyKhn
@@ -57,7 +52,7 @@ Module FILE_IO_Hk
 
         ReDim KuiHky(HkyKhn.kui_n - 1)
         Try
-            s = System.IO.File.ReadAllLines(name, System.Text.Encoding.GetEncoding("Shift-JIS"))
+            s = ReadSik(name)
             l = 0
             For i = 0 To HkyKhn.kui_n - 1
                 With KuiHky(i)
