@@ -72,7 +72,7 @@ Public NotInheritable Class frmAbout
             ByVal e As System.EventArgs _
         ) Handles Bt_OK.Click
         ' ControlBox is False, so this button is the only way the user closes the dialog.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     '---------------------------------------------------------------------------------------------------

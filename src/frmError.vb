@@ -70,7 +70,7 @@ Public Class frmError
     End Sub
 
     Private Sub CB_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_Exit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub CB_Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_Help.Click

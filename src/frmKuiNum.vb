@@ -83,13 +83,12 @@ Public Class frmKuiNum
     End Sub
 
     Private Sub Bt_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_OK.Click
-        ' Data is read back before Dispose, while the grid still exists.
         Get_Grid_KuiNum_Data(GridofKuiNum)
-        Dispose()
+        Close()
     End Sub
 
     Private Sub Bt_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_Cancel.Click
-        Dispose()
+        Close()
     End Sub
 
     Public Sub New()

@@ -240,7 +240,7 @@ Public Class frmShindo
     End Sub
     '   応答スペクトルの算定
     '
-    Private Sub Btn_gm00_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_gm00.Click, ToolStripButton4.Click
+    Private Sub Btn_gm00_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_gm00.Click, ToolStripButton4.Click, MenuItem_Cal_Spc.Click
         ' Damping and time step must be positive before they are written into the wave.dat header.
         If ChkFrmData() <> 0 Then Exit Sub
 
@@ -286,11 +286,12 @@ Public Class frmShindo
         Call Draw_Graph_Line(0, Pic_gm, Pic_bm)                     '   グラフへの出力
 
         Call Draw_Cmb_Point_Data()
+        Pic_gm.Invalidate()                                         '   再描画されるようにする
         Call Enabled_Frm(cBlg.Cal_Fp, cBlg.Cal_Sp)     '   フォームの状況を設定
     End Sub
     '   固有周期の算定
     '
-    Private Sub Btn_gm01_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_gm01.Click, ToolStripButton5.Click
+    Private Sub Btn_gm01_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_gm01.Click, ToolStripButton5.Click, MenuItem_Cal_Tim.Click
         ' These flags are set before validation, so they stay set when Chk_Data fails below.
         cBlg.Cal_Fp = 1
         cBlg.Cal_sw = 1

@@ -171,6 +171,12 @@ Public Class CalcTests
         Main.MenuItem_Calc.PerformClick()
         Assert.Equal({"frmError"}, Ui.Captions.Skip(n).ToArray())
         Assert.Equal("鋼材の肉厚及び腐食に問題があります" & vbCr & "杭1列目", ErMsgMoji)
+        Assert.True(Main.Enabled, "主画面が使えない")
+        Eltenia.kjk.Ksw(0) = 3                                      ' 次は入力エラー: その文が出る
+        Apply()
+        Main.MenuItem_Calc.PerformClick()
+        Assert.Equal("潮位が検討されていません", Global.VELNONIA.My.MyProject.Forms.frmError.Lbl_gm.Text)
+        Assert.True(Main.Enabled, "主画面が使えない")
     End Sub
 
     <Fact>

@@ -219,6 +219,7 @@ Public Class Page4_7Tests
                                     End Sub)
             f.Bt04_KuiNum.PerformClick()
             Assert.Equal("3,", shown)
+            Assert.True(f.Enabled, "主画面が使えない")
             Assert.Equal(If(ok, 4.0, 2.0), Eltenia.kus.Kuihon(0))
             Assert.Equal(If(ok, "4.000", "2.000"), f.Txt04_85.Text)
             Assert.Equal(If(ok, -1, 0), CInt(FState.Dirty))

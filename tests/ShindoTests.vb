@@ -54,7 +54,7 @@ Public Class ShindoTests
     End Function
 
     ' ファイル選択画面 (Mono の画面: 種類とファイル名の欄, 開くボタン) で波形ファイルと種類を選んで応答スペクトルを算定する
-    Private Sub Spectrum(ByVal Tw As Double, Optional ByVal Index As Integer = 2, Optional ByVal ToolBar As Boolean = False)
+    Private Sub Spectrum(ByVal Tw As Double, Optional ByVal Index As Integer = 2, Optional ByVal Item As ToolStripItem = Nothing)
         Dim p As String = Wave(Tw, Index = 1)
         Ui.BeforeAnswer = Sub(d)
                               Dim cb = d.Controls.Cast(Of Control)().Where(Function(c) c.GetType() Is GetType(ComboBox)).Cast(Of ComboBox)().ToList()
@@ -62,7 +62,7 @@ Public Class ShindoTests
                               cb(1).Text = p
                               d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
                           End Sub
-        If ToolBar Then F.ToolStripButton4.PerformClick() Else F.Btn_gm00.PerformClick()
+        If Item IsNot Nothing Then Item.PerformClick() Else F.Btn_gm00.PerformClick()
         Ui.BeforeAnswer = Nothing
     End Sub
 
@@ -89,7 +89,7 @@ Public Class ShindoTests
         Assert.Equal(100, gzh.np)
         Dim Simple As Double = gzh.Gal(50)
         Assert.True(F.Btn_gm01.Enabled)
-        Spectrum(0.5, 1, True)                                      ' FLIP 用の波形は m/s2 (×100 gal)
+        Spectrum(0.5, 1, F.MenuItem_Cal_Spc)                        ' 計算メニューから. FLIP 用の波形は m/s2 (×100 gal)
         Assert.Equal(100.0, cBlg.max_Ag)
         Assert.Equal(100, gzh.np)
         Assert.InRange(gzh.Gal(50), Simple * 0.999, Simple * 1.001)
@@ -99,7 +99,7 @@ Public Class ShindoTests
     Public Sub NaturalPeriodFillsCasesWithWeightSpringPeriodAndCoefficient()
         Open()
         Spectrum(0.5)
-        F.Btn_gm01.PerformClick()
+        F.MenuItem_Cal_Tim.PerformClick()                           ' 計算メニューから
         Assert.Equal(New Object() {"地震時       港外側"}, F.Cmb_gm.Items.Cast(Of Object)().ToArray())
         Assert.Equal("1440.000", F.Txt_gm02.Text)                  ' 30 m2 × 24 kN/m3 × 2 m
         Dim T As Double = 2 * Math.PI * Math.Sqrt(1440 / (9.80665 * Val(F.Txt_gm03.Text)))
@@ -180,6 +180,11 @@ Public Class ShindoTests
         F.Btn_gm00.PerformClick()
         Assert.Equal({"frmError"}, Ui.Captions.Skip(n).ToArray())  ' 波形のファイル選択は出ない
         Assert.Equal("減衰定数が正しい値で入力されていません", ErMsgMoji)
+        Assert.True(F.Enabled, "設計震度の画面が使えない")
+        F.Txt_gm00.Text = "0.05" : F.Txt_gm01.Text = "0"            ' 次は時間間隔: その文が出る
+        F.Btn_gm00.PerformClick()
+        Assert.Equal("時間間隔が正しい値で入力されていません", Global.VELNONIA.My.MyProject.Forms.frmError.Lbl_gm.Text)
+        Assert.True(F.Enabled And Main.Enabled, "設計震度の画面が使えない")
     End Sub
 
     <Fact>

@@ -11,6 +11,10 @@ Public Class StartTests
             Assert.False(f.ToolStripButton5.Enabled)
             Assert.Equal(ELTENIA_PATH, System.IO.Directory.GetCurrentDirectory())
             Assert.Equal(1, Eltenia.kjk.k_n)   ' 新規作成のひな形
+            Ui.CloseOwnForms = True
+            f.MenuItem_About.PerformClick()
+            Assert.Equal("frmAbout", Ui.Captions.Last())
+            Assert.True(f.Enabled, "主画面が使えない")
         Finally
             Finish()
         End Try

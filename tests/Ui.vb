@@ -1,6 +1,6 @@
 ''' <summary>
 ''' 試験用: プログラムが出すメッセージボックス (Windows Forms 内部の画面) を記録し、Answer で閉じる。
-''' CloseOwnForms のときはプログラム自身のモーダル画面 (frmError など) も名前を記録し、閉じるボタンと同じく破棄する。
+''' CloseOwnForms のときはプログラム自身のモーダル画面 (frmError など) も名前を記録し、閉じるボタン (frmError, frmAbout) か Close で閉じる。
 ''' </summary>
 Public Module Ui
     Public ReadOnly Captions As New List(Of String)
@@ -48,7 +48,13 @@ Public Module Ui
                 f.DialogResult = Answer
             ElseIf CloseOwnForms AndAlso f.Modal AndAlso f.GetType().Assembly Is GetType(frmMain).Assembly Then
                 Captions.Add(f.Name)
-                f.Dispose()
+                If TypeOf f Is frmError Then
+                    DirectCast(f, frmError).CB_Exit.PerformClick()
+                ElseIf TypeOf f Is frmAbout Then
+                    DirectCast(f, frmAbout).Bt_OK.PerformClick()
+                Else
+                    f.Close()
+                End If
             End If
         Next
     End Sub
