@@ -247,12 +247,13 @@ Partial Module FILE_IO
                 RecentFile(nRead + 1).Visible = False
             Next nRead
             ' Only RecentFile1 to RecentFile4 are ever written, so at most four rows come back.
-            ' Column 1 holds the value.
+            ' Column 0 holds the name, column 1 the value. The rows come in no set order, so
+            ' the slot number in the name (after "RecentFile") picks the menu item.
             For nRead = 0 To UBound(AllEntries)
                 'UPGRADE_WARNING: オブジェクト mnuRecentFile(nRead).Text の既定プロパティを解決できませんでした。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"' をクリックしてください。
-                RecentFile(nRead + 1).Text = AllEntries(nRead, 1)
+                RecentFile(Val(Mid(AllEntries(nRead, 0), 11))).Text = AllEntries(nRead, 1)
                 'UPGRADE_WARNING: オブジェクト mnuRecentFile(nRead) のプロパティが変更されました。 新しい動作について詳しくは、次をご覧ください 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6BA9B8D2-2A32-4B6E-8D36-44949974A5B4"'
-                RecentFile(nRead + 1).Visible = True
+                RecentFile(Val(Mid(AllEntries(nRead, 0), 11))).Visible = True
             Next nRead
         End If
     End Sub

@@ -47,4 +47,21 @@ Public Class StartTests
         End Try
     End Sub
 
+    '   最近使ったファイル: メニューは RecentFile1 (最新) から順, 開き直したファイルは 1 番に移り重複しない
+    <Fact>
+    Public Sub RecentFilesInOrderWithoutDuplicates()
+        Dim kept As String(,) = GetAllSettings(ThisApp, ThisKey)
+        Dim d As String() = {"desA", "desB", "desC", "desD", "desB"}.Select(Function(n) System.IO.Path.GetTempPath() & n & ".ws3").ToArray()
+        Dim f As frmMain = Start()
+        Try
+            For Each p As String In d : UpdateFileMenu(p) : Next
+            Assert.Equal({d(1), d(3), d(2), d(0)}, RecentFile.Skip(1).Select(Function(m) m.Text).ToArray())
+            Assert.Equal({d(1), d(3), d(2), d(0)}, Enumerable.Range(1, 4).Select(Function(i) GetSetting(ThisApp, ThisKey, "RecentFile" & i)).ToArray())
+        Finally
+            Finish()
+            DeleteSetting(ThisApp, ThisKey)
+            If kept IsNot Nothing Then For i As Integer = 0 To kept.GetUpperBound(0) : SaveSetting(ThisApp, ThisKey, kept(i, 0), kept(i, 1)) : Next
+        End Try
+    End Sub
+
 End Class
