@@ -89,9 +89,10 @@ Partial Module FILE_IO
                     Next
                     RL(2) : .snd.sw_snd = RV(8) : .snd.ksu(0) = RV(8) : .snd.ksu(1) = RV(8) : .snd.ksu(2) = RV(8) : .snd.khData = RV(8)
                     RL(2) : .kuk.Bane = RV(10) : .kuk.sw_Kv = RV(10)
-                    '   腐食速度
+                    '   腐食速度（旧製品は杭ごとの表の代わりに腐食区分 fsk(0..4) と境界深さ bgh の 1 行。表は FskDt_Conv が作る）
                     RL()
-                    For i = 0 To 1
+                    If old <> 0 Then RL() : For i = 0 To 4 : .fsk.fsk(i) = RV(10) : Next : .fsk.bgh = RV(10)
+                    For i = 0 To If(old <> 0, -1, 1)
                         For j = 0 To .kjk.k_n - 1
                             RL() : .Fsk2(i, j).np = RV(8)
                             For k = 0 To .Fsk2(i, j).np - 1

@@ -62,19 +62,26 @@ Public Class FileTests
         End Try
     End Sub
 
-    '   版 2110 より前の旧製品ファイル：SI 単位へ換算し, 腐食区分から腐食速度表を作る
+    '   版 2110 より前の旧製品ファイル：SI 単位へ換算し, 腐食区分 5 つと境界深さの 1 行（杭ごとの表の代わり）から腐食速度表を作る
     <Fact>
     Public Sub OldElteniaFileIsConverted()
         Dim f As String = Tmp & "ft3.eltenia"
         Make_Design()
+        Eltenia.kjk.wtl(1) = 1 : Eltenia.jib(0).ns = 1 : Eltenia.jib(0).hh(0) = -10
         SaveFileAs(f, 1)
-        System.IO.File.WriteAllText(f, "2100" & System.IO.File.ReadAllText(f, SJis).Substring(4), SJis)
+        Dim l As List(Of String) = System.IO.File.ReadAllLines(f, SJis).ToList()
+        Dim a As Integer = l.IndexOf("$腐食速度") + 1
+        l.RemoveRange(a, l.FindIndex(Function(x) x.Contains("$電気防食率")) - a)
+        l.Insert(a, "     0.300     0.100     0.200     0.030     0.020     2.000")
+        l(0) = "2100" & l(0).Substring(4)
+        System.IO.File.WriteAllLines(f, l, SJis)
         Try
             GetFilePath(f, ELTENIA_FPATH, ELTENIA_FTitle)
             OpenFile_eltenia(f, 0)
             Assert.Equal(2110, DATA_VER)
             Assert.Equal(rnd455(240 / 100 * 9.8, 0, 0), Eltenia.ckd.kkd(0))
-            Assert.Equal(2.5, Eltenia.Fsk2(1, 0).StLv(0))
+            Assert.Equal({2.5, 1, -1, -10, -12}, Eltenia.Fsk2(1, 0).StLv.Take(Eltenia.Fsk2(1, 0).np))
+            Assert.Equal({0.3, 0.1, 0.2, 0.03, 0.02}, Eltenia.Fsk2(1, 0).Dval.Take(5))
             Assert.Equal("鋼管式防波堤2007 - ft3", Global.VELNONIA.My.MyProject.Forms.frmMain.Text)
         Finally
             Global.VELNONIA.My.MyProject.Forms.frmMain = Nothing
