@@ -339,13 +339,13 @@ Partial Class frmMain
             Next
             .EpF = v(0) : .Wlim = v(1) : .TKsg = v(2) : .mdK2 = v(3) : .W_C = v(4) : .Ganmacb = v(5) : .Betae = v(6) : .Ganmae = v(7)
             .Cb_C = v(8) : .Cbr_Ck = v(9) : .Clim = v(10) : .C0 = v(11) : .D0 = v(12) : .Dk = v(13) : .Kk_a = v(14) : .Ganmasp = v(15) : .Ganmacl = v(16)
-            .sw_sg(0) = P811_GetChk(Chk_Gnk(0), .sw_sg(0))
-            .sw_sg(1) = P811_GetChk(Chk_Gnk(1), .sw_sg(1))
-            .sw_sg(2) = P811_GetChk(Chk_Gnk(2), .sw_sg(2))
-            .sw_eg(0) = P811_GetChk(Chk_Gnk(3), .sw_eg(0))
-            .sw_eg(1) = P811_GetChk(Chk_Gnk(4), .sw_eg(1))
-            .sw_hg(0) = P811_GetChk(Chk_Gnk(5), .sw_hg(0))
-            .sw_hg(1) = P811_GetChk(Chk_Gnk(6), .sw_hg(1))
+            .sw_sg(0) = P811_GetChk(Chk_Gnk(0))
+            .sw_sg(1) = P811_GetChk(Chk_Gnk(1))
+            .sw_sg(2) = P811_GetChk(Chk_Gnk(2))
+            .sw_eg(0) = P811_GetChk(Chk_Gnk(3))
+            .sw_eg(1) = P811_GetChk(Chk_Gnk(4))
+            .sw_hg(0) = P811_GetChk(Chk_Gnk(5))
+            .sw_hg(1) = P811_GetChk(Chk_Gnk(6))
             .SW_CAL = P811_GetRb(Opt_Gnk, 0, .SW_CAL, 0, 1)
             .SW_DDCAL = P811_GetRb(Opt_Gnk, 2, .SW_DDCAL, 0, 1)
             .SW_Ckval = P811_GetRb(Opt_Gnk, 4, .SW_Ckval, 0, 1)
@@ -513,10 +513,9 @@ Partial Class frmMain
         Return v
     End Function
 
-    '   チェック 2:行う / 外すと 1:行わない（未設定の 0 は外したままなら残す）
-    Private Function P811_GetChk(ByVal Chk As CheckBox, ByVal v As Integer) As Integer
-        If Chk.Checked Then Return 2
-        Return If(v = 2, 1, v)
+    '   チェック 2:行う / 外すと 1:行わない
+    Private Function P811_GetChk(ByVal Chk As CheckBox) As Integer
+        Return If(Chk.Checked, 2, 1)
     End Function
 
     '   コンボの選択番号 = 値（範囲外の値は未選択で表示し、そのまま残す）

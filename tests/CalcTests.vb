@@ -149,6 +149,15 @@ Public Class CalcTests
              End Sub)
     End Sub
 
+    '   新規作成のまま限界状態設計 (港湾基準 H19), 検討項目のチェックなし
+    <Fact>
+    Public Sub LimitStateWithNoCheckTickedCalculates()
+        Eltenia.kjk.ssw = 2 : Eltenia.kjk.fyk = 345 : Eltenia.kjk.fuk = 490
+        Apply()
+        Calc(Sub(r) Assert.Equal("H.H.W.L  変動波浪  波の山が作用", r.Lbl_KJ000.Text))
+        Assert.Equal({1, 1, 1}, Eltenia.GNs.sw_sg)
+    End Sub
+
     <Fact>
     Public Sub InputErrorStopsBeforeTheCalculation()
         Ui.CloseOwnForms = True

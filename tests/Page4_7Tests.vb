@@ -89,6 +89,7 @@ Public Class Page4_7Tests
             Assert.Equal(1, Eltenia.kjk.kkn_sw)
             f.Set_ElteniaData()
             Assert.Equal({"800", "12"}, {f.Cmb04_13.Text, f.Cmb04_14.Text})
+            Assert.Equal(-1, f.Cmb04_15.SelectedIndex)  ' 選ばなかった継手位置以降の杭厚さは未選択のまま
         Finally
             Finish()
         End Try

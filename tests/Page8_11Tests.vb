@@ -166,7 +166,7 @@ Public Class Page8_11Tests
         Try
             With Eltenia
                 .Azk.Gfa(0, 1) = 1.1 : .Azk.Gfe(2, 0) = 1.25 : .Azk.Gms(1) = 1.05 : .Azk.Gia(1, 0) = 1.2
-                .GNs.EpF = 0.00015 : .GNs.Ganmacl = 1.3 : .GNs.sw_sg(2) = 2 : .GNs.sw_hg(1) = 1 : .GNs.sw5 = 2 : .GNs.SW_DKCAL = 1
+                .GNs.EpF = 0.00015 : .GNs.Ganmacl = 1.3 : .GNs.sw_sg(0) = 0 : .GNs.sw_sg(2) = 2 : .GNs.sw_hg(1) = 1 : .GNs.sw5 = 2 : .GNs.SW_DKCAL = 1
                 .GNs.hd(3) = 2.5 : .GNm.ram2 = 0.8 : .GNm.Wl = 1.5
                 .GNm.np = 1 : .GNm.hd(0) = 3 : .GNm.ni(0) = 1000000
             End With
@@ -199,7 +199,7 @@ Public Class Page8_11Tests
                 Assert.Equal(1.3, .Azk.Gfe(0, 1))
                 Assert.Equal(1.1, .Azk.Gfa(0, 1))
                 Assert.Equal(70.0, .GNs.Cb_C)
-                Assert.Equal(New Integer() {0, 0, 1}, .GNs.sw_sg)   ' 外した 2 は 1, 未設定の 0 は残る
+                Assert.Equal(New Integer() {1, 1, 1}, .GNs.sw_sg)   ' 外したものは 2 も 0 も 1:行わない
                 Assert.Equal(New Integer() {2, 1}, .GNs.sw_hg)
                 Assert.Equal(0, .GNs.SW_DDCAL)
                 Assert.Equal(2, .GNs.sw5)
