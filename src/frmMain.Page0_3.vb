@@ -48,11 +48,8 @@ Partial Class frmMain
         Next
         Set_Grid_Cols(Grid_Tkj, KJU_MAX + 1, 40, "上端標高 (m)|上端荷重|下端標高 (m)|下端荷重", "##0.000", 88)
         Set_Grid_Cols(Grid_Jbk, JBK_MAX + 1, 40, "x (m)|y (m)", "#0.000", 80)
-        For Each p As PictureBox In {Pic_Khn, Pic_Nami, Pic_Tkj, Pic_Jbk, Pic_Cwl}
-            p.Image = New Bitmap(p.ClientRectangle.Width, p.ClientRectangle.Height)
-        Next
-        Bm_Khn = Graphics.FromImage(Pic_Khn.Image) : Bm_Nami = Graphics.FromImage(Pic_Nami.Image) : Bm_Tkj = Graphics.FromImage(Pic_Tkj.Image)
-        Bm_Jbk = Graphics.FromImage(Pic_Jbk.Image) : Bm_Cwl = Graphics.FromImage(Pic_Cwl.Image)
+        Bm_Khn = Pic_Bmp(Pic_Khn) : Bm_Nami = Pic_Bmp(Pic_Nami) : Bm_Tkj = Pic_Bmp(Pic_Tkj)
+        Bm_Jbk = Pic_Bmp(Pic_Jbk) : Bm_Cwl = Pic_Bmp(Pic_Cwl)
         For Each g As Graphics In {Bm_Khn, Bm_Nami, Bm_Tkj, Bm_Jbk, Bm_Cwl}
             g.Clear(Color.Black)
         Next
@@ -79,7 +76,7 @@ Partial Class frmMain
 
 #Region "タブ 0 基本条件"
     '   部分係数の欄: 鋼材ごと（BK(i), KK(i)）に Gn(0), Gn(1) の 10 行（対の行は 2 欄）と KK の 5 行, 最後に MK(0), MK(1)。
-    '   元の画面の欄の並びはコードから読めないので, 各欄の Disp_Msg の添字はその鋼材のヒントの範囲から振る
+    '   各欄の Disp_Msg の添字はその鋼材のヒントの範囲から振る
     Private Sub Make_Bk_Boxes()
         Dim bs(,) As Integer = {{20, 50}, {30, 60}, {40, 70}}          ' 鋼材 i, 列 j の最初の添字
         Dim nm() As String = {"SKK400", "SKK490", "SKK400・SKK490 混在"}

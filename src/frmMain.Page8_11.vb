@@ -34,17 +34,17 @@ Partial Class frmMain
         Dim i As Integer
 
         InitializePage8_11()
-        Txt_Cal = P811_Ary(Of TextBox)(TabPage09, "Txt_Cal", 6)
-        Opt_Cal = P811_Ary(Of RadioButton)(TabPage09, "Opt_Cal", 17)
-        Chk_Cal = P811_Ary(Of CheckBox)(TabPage09, "Chk_Cal", 3)
-        Fra_Cal = P811_Ary(Of GroupBox)(TabPage09, "Fra_Cal", 11)
-        Txt_Gnk = P811_Ary(Of TextBox)(TabPage10, "Txt_Gnk", 73)
-        Opt_Gnk = P811_Ary(Of RadioButton)(TabPage10, "Opt_Gnk", 9)
-        Chk_Gnk = P811_Ary(Of CheckBox)(TabPage10, "Chk_Gnk", 6)
-        Fra_Gnk = P811_Ary(Of GroupBox)(TabPage10, "Fra_Gnk", 41)
+        Txt_Cal = Ctl_Ary(Of TextBox)(TabPage09, "Txt_Cal", 6)
+        Opt_Cal = Ctl_Ary(Of RadioButton)(TabPage09, "Opt_Cal", 17)
+        Chk_Cal = Ctl_Ary(Of CheckBox)(TabPage09, "Chk_Cal", 3)
+        Fra_Cal = Ctl_Ary(Of GroupBox)(TabPage09, "Fra_Cal", 11)
+        Txt_Gnk = Ctl_Ary(Of TextBox)(TabPage10, "Txt_Gnk", 73)
+        Opt_Gnk = Ctl_Ary(Of RadioButton)(TabPage10, "Opt_Gnk", 9)
+        Chk_Gnk = Ctl_Ary(Of CheckBox)(TabPage10, "Chk_Gnk", 6)
+        Fra_Gnk = Ctl_Ary(Of GroupBox)(TabPage10, "Fra_Gnk", 41)
         Grd_Gnk = New AEC_GRID() {Grd_Gnk00, Grd_Gnk01}
-        Txt_Hky = P811_Ary(Of TextBox)(TabPage11, "Txt_Hky", 55)
-        Cmb_Hky = P811_Ary(Of ComboBox)(TabPage11, "Cmb_Hky", 8)
+        Txt_Hky = Ctl_Ary(Of TextBox)(TabPage11, "Txt_Hky", 55)
+        Cmb_Hky = Ctl_Ary(Of ComboBox)(TabPage11, "Cmb_Hky", 8)
         Grd_Hky = New AEC_GRID() {Grd_Hky0, Grd_Hky1, Grd_Hky2}
 
         For Each t As TextBox In Txt_Cal.Concat(Txt_Gnk).Concat(Txt_Hky)
@@ -200,15 +200,15 @@ Partial Class frmMain
                 Chk_Cal(i).Checked = (.Ksw(i) <> 0)
             Next
             Txt_Cal(6).Text = Format(.jg_Cskd, "#0.0")
-            P811_SetRb(Opt_Cal, 0, .ssw, 2, 1)         ' 1:ピン 2:自由
-            P811_SetRb(Opt_Cal, 2, .ZktlSw, 0, 1)
-            P811_SetRb(Opt_Cal, 4, .cal_ork, 0, 1)
-            P811_SetRb(Opt_Cal, 6, .nre_sw, 0, 1)
-            P811_SetRb(Opt_Cal, 8, .kuijsw(0), 0, 1)
-            P811_SetRb(Opt_Cal, 10, .kuijsw(1), 0, 1)
-            P811_SetRb(Opt_Cal, 12, .nk_sw, 0, 1)
-            P811_SetRb(Opt_Cal, 14, .sw_Cskd, 0, 1)
-            P811_SetRb(Opt_Cal, 16, .sw_Jbk_G, 0, 1)
+            Set_Opt(Opt_Cal, 0, 2, 2 - .ssw)         ' 1:ピン 2:自由
+            Set_Opt(Opt_Cal, 2, 2, .ZktlSw)
+            Set_Opt(Opt_Cal, 4, 2, .cal_ork)
+            Set_Opt(Opt_Cal, 6, 2, .nre_sw)
+            Set_Opt(Opt_Cal, 8, 2, .kuijsw(0))
+            Set_Opt(Opt_Cal, 10, 2, .kuijsw(1))
+            Set_Opt(Opt_Cal, 12, 2, .nk_sw)
+            Set_Opt(Opt_Cal, 14, 2, .sw_Cskd)
+            Set_Opt(Opt_Cal, 16, 2, .sw_Jbk_G)
         End With
         For k = 0 To KUI_MAX
             For i = 0 To PD_MAX
@@ -230,28 +230,28 @@ Partial Class frmMain
                 .Ksw(i) = If(Chk_Cal(i).Checked, 1, 0)
             Next
             .jg_Cskd = Val(Txt_Cal(6).Text)
-            .ssw = P811_GetRb(Opt_Cal, 0, .ssw, 2, 1)
-            .ZktlSw = P811_GetRb(Opt_Cal, 2, .ZktlSw, 0, 1)
-            .cal_ork = P811_GetRb(Opt_Cal, 4, .cal_ork, 0, 1)
-            .nre_sw = P811_GetRb(Opt_Cal, 6, .nre_sw, 0, 1)
-            .kuijsw(0) = P811_GetRb(Opt_Cal, 8, .kuijsw(0), 0, 1)
-            .kuijsw(1) = P811_GetRb(Opt_Cal, 10, .kuijsw(1), 0, 1)
-            .nk_sw = P811_GetRb(Opt_Cal, 12, .nk_sw, 0, 1)
-            .sw_Cskd = P811_GetRb(Opt_Cal, 14, .sw_Cskd, 0, 1)
-            .sw_Jbk_G = P811_GetRb(Opt_Cal, 16, .sw_Jbk_G, 0, 1)
+            .ssw = 2 - Get_Opt(Opt_Cal, 0, 2, 2 - .ssw)
+            .ZktlSw = Get_Opt(Opt_Cal, 2, 2, .ZktlSw)
+            .cal_ork = Get_Opt(Opt_Cal, 4, 2, .cal_ork)
+            .nre_sw = Get_Opt(Opt_Cal, 6, 2, .nre_sw)
+            .kuijsw(0) = Get_Opt(Opt_Cal, 8, 2, .kuijsw(0))
+            .kuijsw(1) = Get_Opt(Opt_Cal, 10, 2, .kuijsw(1))
+            .nk_sw = Get_Opt(Opt_Cal, 12, 2, .nk_sw)
+            .sw_Cskd = Get_Opt(Opt_Cal, 14, 2, .sw_Cskd)
+            .sw_Jbk_G = Get_Opt(Opt_Cal, 16, 2, .sw_Jbk_G)
         End With
         '   任意点は上から空欄までを取る
         For k = 0 To KUI_MAX
             With Eltenia.pD(k)
                 .np = 0
-                Do While .np <= PD_MAX AndAlso P811_Cel(Grd_Cal, .np, k) <> ""
-                    .Dp(.np) = Val(P811_Cel(Grd_Cal, .np, k))
+                Do While .np <= PD_MAX AndAlso Grid_Txt(Grd_Cal, .np, k) <> ""
+                    .Dp(.np) = Grid_Val(Grd_Cal, .np, k)
                     .np = .np + 1
                 Loop
             End With
             For i = 0 To Kto_Hd.Length - 1
                 Dim a As Array = Kto_Fld()(i)
-                a.SetValue(Convert.ChangeType(Val(P811_Cel(Grd_Kto, i, k)), a.GetType().GetElementType()), k)
+                a.SetValue(Convert.ChangeType(Grid_Val(Grd_Kto, i, k), a.GetType().GetElementType()), k)
             Next
         Next
     End Sub
@@ -293,13 +293,13 @@ Partial Class frmMain
             For i = 0 To 6
                 Chk_Gnk(i).Checked = (Choose(i + 1, .sw_sg(0), .sw_sg(1), .sw_sg(2), .sw_eg(0), .sw_eg(1), .sw_hg(0), .sw_hg(1)) = 2)
             Next
-            P811_SetRb(Opt_Gnk, 0, .SW_CAL, 0, 1)
-            P811_SetRb(Opt_Gnk, 2, .SW_DDCAL, 0, 1)
-            P811_SetRb(Opt_Gnk, 4, .SW_Ckval, 0, 1)
-            P811_SetRb(Opt_Gnk, 6, .SW_DKCAL, 0, 1)
-            P811_SetRb(Opt_Gnk, 8, .sw5, 1, 2)
+            Set_Opt(Opt_Gnk, 0, 2, .SW_CAL)
+            Set_Opt(Opt_Gnk, 2, 2, .SW_DDCAL)
+            Set_Opt(Opt_Gnk, 4, 2, .SW_Ckval)
+            Set_Opt(Opt_Gnk, 6, 2, .SW_DKCAL)
+            Set_Opt(Opt_Gnk, 8, 2, .sw5 - 1)
             For i = 0 To 3
-                P811_Row(Grd_Gnk(1), i, .hd(i), .hy(i), .sw4(i), .sw1(i), .tt(i), .ll(i), .bt(i), .hb(i))
+                Set_Grid_Row(Grd_Gnk(1), i, .hd(i), .hy(i), .sw4(i), .sw1(i), .tt(i), .ll(i), .bt(i), .hb(i))
             Next
         End With
 
@@ -310,9 +310,9 @@ Partial Class frmMain
             Txt_Gnk(73).Text = Format(.ram0, "#0.000")
             For i = 0 To GNM_MAX
                 If i < .np Then
-                    P811_Row(Grd_Gnk(0), i, .hd(i), .hy(i), .sw4(i), .sw1(i), .tt(i), .ll(i), .bt(i), .hb(i), .ni(i))
+                    Set_Grid_Row(Grd_Gnk(0), i, .hd(i), .hy(i), .sw4(i), .sw1(i), .tt(i), .ll(i), .bt(i), .hb(i), .ni(i))
                 Else
-                    P811_Row(Grd_Gnk(0), i)
+                    Set_Grid_Row(Grd_Gnk(0), i)
                 End If
             Next
         End With
@@ -321,6 +321,7 @@ Partial Class frmMain
     Private Sub Get_Page10()
         Dim i, c As Integer
         Dim v() As Double
+        Dim Grd As AEC_GRID
         Dim G()(,) As Double = Azk_Ary()
         For i = 0 To 7
             For c = 0 To 3
@@ -346,14 +347,15 @@ Partial Class frmMain
             .sw_eg(1) = P811_GetChk(Chk_Gnk(4))
             .sw_hg(0) = P811_GetChk(Chk_Gnk(5))
             .sw_hg(1) = P811_GetChk(Chk_Gnk(6))
-            .SW_CAL = P811_GetRb(Opt_Gnk, 0, .SW_CAL, 0, 1)
-            .SW_DDCAL = P811_GetRb(Opt_Gnk, 2, .SW_DDCAL, 0, 1)
-            .SW_Ckval = P811_GetRb(Opt_Gnk, 4, .SW_Ckval, 0, 1)
-            .SW_DKCAL = P811_GetRb(Opt_Gnk, 6, .SW_DKCAL, 0, 1)
-            .sw5 = P811_GetRb(Opt_Gnk, 8, .sw5, 1, 2)
+            .SW_CAL = Get_Opt(Opt_Gnk, 0, 2, .SW_CAL)
+            .SW_DDCAL = Get_Opt(Opt_Gnk, 2, 2, .SW_DDCAL)
+            .SW_Ckval = Get_Opt(Opt_Gnk, 4, 2, .SW_Ckval)
+            .SW_DKCAL = Get_Opt(Opt_Gnk, 6, 2, .SW_DKCAL)
+            .sw5 = Get_Opt(Opt_Gnk, 8, 2, .sw5 - 1) + 1
+            Grd = Grd_Gnk(1)
             For i = 0 To 3
-                v = P811_Val(Grd_Gnk(1), i)
-                .hd(i) = v(0) : .hy(i) = v(1) : .sw4(i) = v(2) : .sw1(i) = v(3) : .tt(i) = v(4) : .ll(i) = v(5) : .bt(i) = v(6) : .hb(i) = v(7)
+                .hd(i) = Grid_Val(Grd, i, 0) : .hy(i) = Grid_Val(Grd, i, 1) : .sw4(i) = Grid_Val(Grd, i, 2) : .sw1(i) = Grid_Val(Grd, i, 3)
+                .tt(i) = Grid_Val(Grd, i, 4) : .ll(i) = Grid_Val(Grd, i, 5) : .bt(i) = Grid_Val(Grd, i, 6) : .hb(i) = Grid_Val(Grd, i, 7)
             Next
         End With
 
@@ -364,10 +366,11 @@ Partial Class frmMain
             .ram0 = Val(Txt_Gnk(73).Text)
             '   疲労の波は上から空欄の行まで
             .np = 0
-            Do While .np <= GNM_MAX AndAlso P811_Cel(Grd_Gnk(0), .np, 0) <> ""
+            Grd = Grd_Gnk(0)
+            Do While .np <= GNM_MAX AndAlso Grid_Txt(Grd, .np, 0) <> ""
                 i = .np
-                v = P811_Val(Grd_Gnk(0), i)
-                .hd(i) = v(0) : .hy(i) = v(1) : .sw4(i) = v(2) : .sw1(i) = v(3) : .tt(i) = v(4) : .ll(i) = v(5) : .bt(i) = v(6) : .hb(i) = v(7) : .ni(i) = v(8)
+                .hd(i) = Grid_Val(Grd, i, 0) : .hy(i) = Grid_Val(Grd, i, 1) : .sw4(i) = Grid_Val(Grd, i, 2) : .sw1(i) = Grid_Val(Grd, i, 3)
+                .tt(i) = Grid_Val(Grd, i, 4) : .ll(i) = Grid_Val(Grd, i, 5) : .bt(i) = Grid_Val(Grd, i, 6) : .hb(i) = Grid_Val(Grd, i, 7) : .ni(i) = Grid_Val(Grd, i, 8)
                 .np = .np + 1
             Loop
         End With
@@ -410,9 +413,9 @@ Partial Class frmMain
             With Eltenia.Fsk2(0, k)
                 For i = 0 To FSK_MAX
                     If i < .np Then
-                        P811_Row(Grd_Hky(k), i, .StLv(i), .Dval(i), .Bsyk(i))
+                        Set_Grid_Row(Grd_Hky(k), i, .StLv(i), .Dval(i), .Bsyk(i))
                     Else
-                        P811_Row(Grd_Hky(k), i)
+                        Set_Grid_Row(Grd_Hky(k), i)
                     End If
                 Next
             End With
@@ -446,9 +449,8 @@ Partial Class frmMain
         For k = 0 To KUI_MAX
             With Eltenia.Fsk2(0, k)
                 .np = 0
-                Do While .np <= FSK_MAX AndAlso P811_Cel(Grd_Hky(k), .np, 0) <> ""
-                    v = P811_Val(Grd_Hky(k), .np)
-                    .StLv(.np) = v(0) : .Dval(.np) = v(1) : .Bsyk(.np) = v(2)
+                Do While .np <= FSK_MAX AndAlso Grid_Txt(Grd_Hky(k), .np, 0) <> ""
+                    .StLv(.np) = Grid_Val(Grd_Hky(k), .np, 0) : .Dval(.np) = Grid_Val(Grd_Hky(k), .np, 1) : .Bsyk(.np) = Grid_Val(Grd_Hky(k), .np, 2)
                     .np = .np + 1
                 Loop
             End With
@@ -471,48 +473,6 @@ Partial Class frmMain
     '---------------------------
     '   タブ 8～11 の補助
     '---------------------------
-    '   名前が Pre & 2 桁の添字 のコントロールを添字 0～n の配列に集める（無い添字は Nothing）
-    Private Function P811_Ary(Of T As Control)(ByVal Box As Control, ByVal Pre As String, ByVal n As Integer) As T()
-        Dim a(n) As T
-        Dim c() As Control
-        For i As Integer = 0 To n
-            c = Box.Controls.Find(Pre & Format(i, "00"), True)
-            If c.Length > 0 Then a(i) = c(0)
-        Next
-        Return a
-    End Function
-
-    '   行 r に値を書く（値が無ければ空欄）
-    Private Sub P811_Row(ByVal Grid As AEC_GRID, ByVal r As Integer, ByVal ParamArray v() As Double)
-        For c As Integer = 0 To Grid.ColumnCount - 1
-            Grid.Rows(r).Cells(c).Value = If(c < v.Length, Format(v(c), Grid.Columns(c).Tag), "")
-        Next
-    End Sub
-
-    Private Function P811_Cel(ByVal Grid As AEC_GRID, ByVal r As Integer, ByVal c As Integer) As String
-        Return Trim(CStr(Grid.Rows(r).Cells(c).Value))
-    End Function
-
-    Private Function P811_Val(ByVal Grid As AEC_GRID, ByVal r As Integer) As Double()
-        Dim v(Grid.ColumnCount - 1) As Double
-        For c As Integer = 0 To Grid.ColumnCount - 1
-            v(c) = Val(P811_Cel(Grid, r, c))
-        Next
-        Return v
-    End Function
-
-    '   2 択のラジオボタン Rb(i), Rb(i+1) = 値 v0, v1（どちらでもない値は両方外す・選択なしは元の値）
-    Private Sub P811_SetRb(ByVal Rb() As RadioButton, ByVal i As Integer, ByVal v As Integer, ByVal v0 As Integer, ByVal v1 As Integer)
-        Rb(i).Checked = (v = v0)
-        Rb(i + 1).Checked = (v = v1)
-    End Sub
-
-    Private Function P811_GetRb(ByVal Rb() As RadioButton, ByVal i As Integer, ByVal v As Integer, ByVal v0 As Integer, ByVal v1 As Integer) As Integer
-        If Rb(i).Checked Then Return v0
-        If Rb(i + 1).Checked Then Return v1
-        Return v
-    End Function
-
     '   チェック 2:行う / 外すと 1:行わない
     Private Function P811_GetChk(ByVal Chk As CheckBox) As Integer
         Return If(Chk.Checked, 2, 1)

@@ -291,6 +291,33 @@ Public Class frmMain
         Return v
     End Function
 
+    '   名前が Pre & 2 桁の添字 のコントロールを添字 0～n の配列に集める（無い添字は Nothing）
+    Private Function Ctl_Ary(Of T As Control)(ByVal Box As Control, ByVal Pre As String, ByVal n As Integer) As T()
+        Dim a(n) As T
+        Dim c() As Control
+        For i As Integer = 0 To n
+            c = Box.Controls.Find(Pre & Format(i, "00"), True)
+            If c.Length > 0 Then a(i) = c(0)
+        Next
+        Return a
+    End Function
+
+    '   表の行 r に値を書く（列の Tag の書式で。値が無い列は空欄）
+    Private Sub Set_Grid_Row(ByVal g As AEC_GRID, ByVal r As Integer, ByVal ParamArray v() As Object)
+        For c As Integer = 0 To g.ColumnCount - 1
+            g.Rows(r).Cells(c).Value = If(c < v.Length, Format(v(c), g.Columns(c).Tag), "")
+        Next
+    End Sub
+
+    '   表の欄 (行 r, 列 c) の文字 / 数値
+    Private Function Grid_Txt(ByVal g As AEC_GRID, ByVal r As Integer, ByVal c As Integer) As String
+        Return Trim(g.Rows(r).Cells(c).Value & "")
+    End Function
+
+    Private Function Grid_Val(ByVal g As AEC_GRID, ByVal r As Integer, ByVal c As Integer) As Double
+        Return Val(Grid_Txt(g, r, c))
+    End Function
+
     Private Function Pic_Bmp(ByVal p As PictureBox) As Graphics
         p.Image = New Bitmap(p.ClientRectangle.Width, p.ClientRectangle.Height)
         Return Graphics.FromImage(p.Image)
