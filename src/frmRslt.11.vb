@@ -138,27 +138,27 @@ Partial Public Class frmRslt
                 Lbl_KJ100.Text = Joken_Text(.WlName, .HGsw, .YTsw)
                 '押し込み力 (j_sw = 1: σcv と τv, 他: τvt のみ)
                 Dsp_Sen(Lin_KTk00, .ksw(n, 0) <> 0 And .j_sw(n) = 1, Lbl_KTk00, Lbl_KTk01, Lbl_KTk02)
-                Dsp_Hantei(.sigcv(n) <= .sigca(n), "≧＜", Lbl_KTk00, Lbl_KTk01, Lbl_KTk02,
+                Dsp_Hantei(.sigcv(n) + 0.000001 <= .sigca(n), "≧＜", Lbl_KTk00, Lbl_KTk01, Lbl_KTk02,
                            "σca = " & Fm(.sigca(n)), "σcv = " & Fm(.sigcv(n)))
                 Dsp_Sen(Lin_KTk03, .ksw(n, 0) <> 0, Lbl_KTk03, Lbl_KTk04, Lbl_KTk05)
                 If .j_sw(n) = 1 Then
-                    Dsp_Hantei(.tauv(n) <= .taua(n), "≧＜", Lbl_KTk03, Lbl_KTk04, Lbl_KTk05,
+                    Dsp_Hantei(.tauv(n) + 0.000001 <= .taua(n), "≧＜", Lbl_KTk03, Lbl_KTk04, Lbl_KTk05,
                                "τa = " & Fm(.taua(n)), "τv = " & Fm(.tauv(n)))
                 Else
-                    Dsp_Hantei(.tauvt(n) <= .tauat(n), "≧＜", Lbl_KTk03, Lbl_KTk04, Lbl_KTk05,
+                    Dsp_Hantei(.tauvt(n) + 0.000001 <= .tauat(n), "≧＜", Lbl_KTk03, Lbl_KTk04, Lbl_KTk05,
                                "τa = " & Fm(.tauat(n)), "τv = " & Fm(.tauvt(n)))
                 End If
                 '押込み力／引抜き力 L = la ≦ lz,  曲げモーメント L = lb ≦ lz
                 Dsp_Sen(Lin_KTk04, .ksw(n, 1) <> 0, Lbl_KTk13, Lbl_KTk14, Lbl_KTk15)
-                Dsp_Hantei(.la(n) <= .lz(n), "≦＞", Lbl_KTk13, Lbl_KTk14, Lbl_KTk15, Fm(.la(n)), Fm(.lz(n)))
+                Dsp_Hantei(.la(n) + 0.000001 <= .lz(n), "≦＞", Lbl_KTk13, Lbl_KTk14, Lbl_KTk15, Fm(.la(n)), Fm(.lz(n)))
                 Dsp_Sen(Lin_KTk05, .ksw(n, 2) <> 0, Lbl_KTk18, Lbl_KTk19, Lbl_KTk20)
-                Dsp_Hantei(.lb(n) <= .lz(n), "≦＞", Lbl_KTk18, Lbl_KTk19, Lbl_KTk20, Fm(.lb(n)), Fm(.lz(n)))
+                Dsp_Hantei(.lb(n) + 0.000001 <= .lz(n), "≦＞", Lbl_KTk18, Lbl_KTk19, Lbl_KTk20, Fm(.lb(n)), Fm(.lz(n)))
                 '水平力及びモーメント (j_sw = 1 のみ)
                 Dsp_Sen(Lin_KTk01, .ksw(n, 3) <> 0 And .j_sw(n) = 1, Lbl_KTk06, Lbl_KTk07, Lbl_KTk08)
-                Dsp_Hantei(.sigch(n) <= .sigca(n), "≧＜", Lbl_KTk06, Lbl_KTk07, Lbl_KTk08,
+                Dsp_Hantei(.sigch(n) + 0.000001 <= .sigca(n), "≧＜", Lbl_KTk06, Lbl_KTk07, Lbl_KTk08,
                            "σca = " & Fm(.sigca(n)), "σch = " & Fm(.sigch(n)))
                 Dsp_Sen(Lin_KTk02, .ksw(n, 3) <> 0 And .j_sw(n) = 1, Lbl_KTk09, Lbl_KTk10, Lbl_KTk11)
-                Dsp_Hantei(.tauh(n) <= .taua(n), "≧＜", Lbl_KTk09, Lbl_KTk10, Lbl_KTk11,
+                Dsp_Hantei(.tauh(n) + 0.000001 <= .taua(n), "≧＜", Lbl_KTk09, Lbl_KTk10, Lbl_KTk11,
                            "τa = " & Fm(.taua(n)), "τh = " & Fm(.tauh(n)))
             End With
         Else
@@ -186,7 +186,7 @@ Partial Public Class frmRslt
                 End If
                 For j = 0 To 4
                     Dsp_Sen(lin(j), .ksw(n, j) <> 0, lbl(ia(j)), lbl(ia(j) + 1), lbl(ic(j)))
-                    Dsp_Hantei(v(j) <= w(j), "≦＞", lbl(ia(j)), lbl(ia(j) + 1), lbl(ic(j)), Fm(v(j)), Fm(w(j)))
+                    Dsp_Hantei(v(j) + 0.000001 <= w(j), "≦＞", lbl(ia(j)), lbl(ia(j) + 1), lbl(ic(j)), Fm(v(j)), Fm(w(j)))
                 Next
             End With
         End If
@@ -201,8 +201,8 @@ Partial Public Class frmRslt
             Lin_Fsmn00.Visible = (.f_sw = 0)          '検討なし
             Pnl_Fsm0.Visible = (.f_sw <> 0)
             Pnl_Fsm1.Visible = (.f_sw <> 0)
-            Dsp_Hantei(.ra <= .uhn0, "≦＞", Lbl_fsm0, Lbl_fsm1, Lbl_fsm2, "Ra = " & Fm(.ra), Fm(.uhn0))
-            Dsp_Hantei(.ra <= .uhn1, "≦＞", Lbl_fsm3, Lbl_fsm4, Lbl_fsm5, "Ra = " & Fm(.ra), Fm(.uhn1))
+            Dsp_Hantei(.ra + 0.000001 <= .uhn0, "≦＞", Lbl_fsm0, Lbl_fsm1, Lbl_fsm2, "Ra = " & Fm(.ra), Fm(.uhn0))
+            Dsp_Hantei(.ra + 0.000001 <= .uhn1, "≦＞", Lbl_fsm3, Lbl_fsm4, Lbl_fsm5, "Ra = " & Fm(.ra), Fm(.uhn1))
         End With
     End Sub
 

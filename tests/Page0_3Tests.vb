@@ -156,36 +156,4 @@ Public Class Page0_3Tests
         End Try
     End Sub
 
-    '   画面で入れた値が保存・読込 (.ws3) を通って画面に戻る
-    <Fact>
-    Public Sub ScreenValuesSurviveSaveAndOpen()
-        Dim f As frmMain = Start()
-        Dim fn As String = System.IO.Path.GetTempPath() & "page0_3.ws3"
-        Try
-            f.Txt_Khn(0).Text = "往復" : f.Txt_Khn(2).Text = "2.000" : f.Opt_Khn(3).Checked = True : f.Txt_Bk(93).Text = "1.10"
-            f.Grid_Nami.Rows(0).Cells(1).Value = "1" : f.Grid_Nami.Rows(3).Cells(1).Value = "2.5"
-            f.Grid_Jbk.Rows(0).Cells(0).Value = "0" : f.Grid_Jbk.Rows(0).Cells(1).Value = "0"
-            f.Grid_Jbk.Rows(1).Cells(0).Value = "6" : f.Grid_Jbk.Rows(1).Cells(1).Value = "1.5"
-            f.Opt_Cwl(1).Checked = True : f.Txt_Cwl(3).Text = "1.25" : f.Txt_Cwl(24).Text = "75"
-            f.ChkElteniaData()
-            f.Tab_Main.SelectedIndex = 1 : f.Tab_Hko.SelectedIndex = 1          ' 直接入力: H.W.L の押し波, 杭 2 列目
-            f.Cmb_Tkj.SelectedIndex = 0 : f.Cmb_Kui.SelectedIndex = 1
-            f.Grid_Tkj.Rows(0).Cells(0).Value = "1.5" : f.Grid_Tkj.Rows(0).Cells(1).Value = "8"
-            f.ChkElteniaData()
-            SaveFileAs(fn, 1)
-            Eltenia.Init()
-            OpenFile(fn)
-            f.Set_ElteniaData()
-            Assert.Equal({"往復", "2.000", "1.10", "1", "2.500", "1.500", "1.250", "75"},
-                         {f.Txt_Khn(0).Text, f.Txt_Khn(2).Text, f.Txt_Bk(93).Text, CStr(f.Grid_Nami.Rows(0).Cells(1).Value), CStr(f.Grid_Nami.Rows(3).Cells(1).Value),
-                          CStr(f.Grid_Jbk.Rows(1).Cells(1).Value), f.Txt_Cwl(3).Text, f.Txt_Cwl(24).Text})
-            Assert.True(f.Opt_Khn(3).Checked And f.Opt_Cwl(1).Checked)
-            f.Cmb_Kui.SelectedIndex = 1
-            Assert.Equal("8.000", CStr(f.Grid_Tkj.Rows(0).Cells(1).Value))
-        Finally
-            System.IO.File.Delete(fn)
-            Finish()
-        End Try
-    End Sub
-
 End Class

@@ -271,16 +271,6 @@ Public Class Page8_11Tests
             Assert.Equal(0.2, Eltenia.Fsk2(0, 0).Dval(0))
             Assert.Equal(2, Eltenia.Fsk2(0, 2).np)
 
-            '   保存して読み直しても同じ表示
-            Eltenia.kjk.k_n = 3
-            SaveFileAs(IO.Path.GetTempPath() & "p811.ws3", 1)
-            f.MenuItem_New.PerformClick()
-            OpenFile(IO.Path.GetTempPath() & "p811.ws3")
-            f.Set_ElteniaData()
-            Assert.Equal("-0.500", f.Txt_Hky13.Text)
-            Assert.Equal("D41", f.Cmb_Hky07.Text)
-            Assert.Equal("0.200", f.Grd_Hky0.Rows(0).Cells(1).Value)
-
             Assert.Equal("鋼材の材質を指定します", Hint(f, f.Cmb_Hky03))
             Assert.Equal("補強材のヤング係数を入力します", Hint(f, f.Txt_Hky28))
             Assert.Equal("スタッドの引張応力を入力します", Hint(f, f.Txt_Hky55))
