@@ -39,14 +39,14 @@ Module CalTool
             fk = K1 * gou + s1 - (k2 * gou + s2)
 
             '収束の場合
-            If fa * fk < 0 Then
-                If Math.Abs(fa + fk) < 0.0000001 Then
+            If fa * fk <= 0 Then
+                If Math.Abs(fk) < 0.0000001 Then
                     Exit For
                 Else
                     b = gou
                 End If
-            ElseIf fb * fk < 0 Then
-                If Math.Abs(fb + fk) < 0.0000001 Then
+            ElseIf fb * fk <= 0 Then
+                If Math.Abs(fk) < 0.0000001 Then
                     Exit For
                 Else
                     a = gou
@@ -265,13 +265,13 @@ Module CalTool
         If s_out = 1 Or e_out = 1 Then
 
             '   左側
-            If funCal_ktn(sx, sy, ex, ey, xmin, ymin, xmin, ymax, rsx(cnt), rsy(cnt)) = 0 Then cnt = cnt + 1
+            If funCal_ktn(sx, sy, ex, ey, xmin, ymin, xmin, ymax, rsx(cnt), rsy(cnt)) = 0 Then cnt = cnt + funCal_newpt(rsx, rsy, cnt)
 
-            If funCal_ktn(sx, sy, ex, ey, xmin, ymax, xmax, ymax, rsx(cnt), rsy(cnt)) = 0 Then cnt = cnt + 1
+            If funCal_ktn(sx, sy, ex, ey, xmin, ymax, xmax, ymax, rsx(cnt), rsy(cnt)) = 0 Then cnt = cnt + funCal_newpt(rsx, rsy, cnt)
 
-            If funCal_ktn(sx, sy, ex, ey, xmax, ymax, xmax, ymin, rsx(cnt), rsy(cnt)) = 0 Then cnt = cnt + 1
+            If funCal_ktn(sx, sy, ex, ey, xmax, ymax, xmax, ymin, rsx(cnt), rsy(cnt)) = 0 Then cnt = cnt + funCal_newpt(rsx, rsy, cnt)
 
-            If funCal_ktn(sx, sy, ex, ey, xmax, ymin, xmin, ymin, rsx(cnt), rsy(cnt)) = 0 Then cnt = cnt + 1
+            If funCal_ktn(sx, sy, ex, ey, xmax, ymin, xmin, ymin, rsx(cnt), rsy(cnt)) = 0 Then cnt = cnt + funCal_newpt(rsx, rsy, cnt)
             '二交点があるか診断
             If cnt = 0 Then
                 funCal_lsoto = 1
@@ -297,6 +297,15 @@ Module CalTool
         funCal_lsoto = 0
     End Function
 
+    ' Returns 1 if the point at index cnt differs from all earlier points, else 0.
+    Private Function funCal_newpt(ByVal rsx() As Double, ByVal rsy() As Double, ByVal cnt As Integer) As Integer
+        Dim j As Integer
+        For j = 0 To cnt - 1
+            If Math.Abs(rsx(j) - rsx(cnt)) < 1 * 10 ^ -10 And Math.Abs(rsy(j) - rsy(cnt)) < 1 * 10 ^ -10 Then Return 0
+        Next
+        Return 1
+    End Function
+
     ''' <summary>
     ''' Simpson's rule for exp(-t*t) from 0 to z, using about 100 steps per unit of z. For z=0.5:
     ''' n=50 and dev=0.01, giving 25 Simpson pairs. When n is 0 the loop does not run and the result
@@ -309,7 +318,7 @@ Module CalTool
 
         val = 0
 
-        n = Marume.rnd455(z * 100, 0, 0)
+        n = Marume.rnd455(Math.Abs(z) * 100, 0, 0)
         ' Simpson's rule needs an even number of steps.
         If Int(n) Mod 2 = 1 Then
             n = n + 1
@@ -406,7 +415,7 @@ Module CalTool
         ElseIf kei = 32 Then
             Set_As = 7.942
         ElseIf kei = 35 Then
-            Set_As = 9.556
+            Set_As = 9.566
         ElseIf kei = 38 Then
             Set_As = 11.401
         ElseIf kei = 41 Then
