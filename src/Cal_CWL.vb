@@ -708,7 +708,7 @@ Module Cal_CWL
             c = 19.5 * CWL.W_C ^ 2 - 13.8 * CWL.W_C - 5.74 + Marume.Log10(31500000.0)
         End If
 
-        cww.dwl = Marume.rnd455(3 * cww.se / cww.Es / 1000 + cww.ef, 6)
+        cww.dwl = Marume.rnd455(3 * (cww.se / cww.Es / 1000 + cww.ef), 6)
         ' wl appears as a divisor, so a zero Wlim or da makes Ddd infinite.
         cww.Ddd = Marume.rnd455(cww.gmc(1) * CWL.Dk + cww.dwl * (cww.ww / cww.wl) ^ 2 * CWL.D0, 6)
 
