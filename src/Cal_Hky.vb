@@ -154,9 +154,9 @@ Module Cal_Hky
             ep_0 = KuiHky(kn).AlpMgn
 
             '降伏モーメント
-            KuiHky(kn).Mrc = Cal_Mrc(KuiHky(kn).Rt, KuiHky(kn).Rc, KuiHky(kn).Atsu, Xk1, Math.Round(ep_d, 4), Math.Round(ep_0, 3),
+            KuiHky(kn).Mrc = Cal_Mrc(KuiHky(kn).Rt, KuiHky(kn).Rc, KuiHky(kn).Atsu, Xk1, Math.Round(ep_d, 6), Math.Round(ep_0, 3),
                     HkyKhn.Sgca * 1000)   '外縁引張側
-            KuiHky(kn).Mrs = Cal_Mrs(KuiHky(kn).Rt, KuiHky(kn).Rc, KuiHky(kn).Atsu, Xk1, ep_d, Math.Round(ep_0, 3),
+            KuiHky(kn).Mrs = Cal_Mrs(KuiHky(kn).Rt, KuiHky(kn).Rc, KuiHky(kn).Atsu, Xk1, Math.Round(ep_d, 6), Math.Round(ep_0, 3),
                     HkyKhn.Sgsa * 1000)   '内縁引張側
 
             ' Mrr is the smaller yield moment, from whichever edge governs.
@@ -485,7 +485,7 @@ Module Cal_Hky
             xi = (Ts + Xt) / 2.0
 
             CoNc(100.0, Rc, h, t, xi, Xk1, 0.002, 0.0035, b, Nc, Mc)
-            RbAr(100.0, Rc, Rt, t, xi, 0.035, 200000000.0, e, s, d, Ns, Ms)
+            RbAr(100.0, Rc, Rt, t, xi, 0.0035, 200000000.0, e, s, d, Ns, Ms)
 
             Ne = Mc + Ms
 
@@ -585,7 +585,7 @@ Module Cal_Hky
 
         ' Stress at the bar farthest on the tension side, Rt + Rc − s1s1 beyond the neutral axis,
         ' using the s1s1 and x left by the last pass of the loops. The 0.001 takes kN/m² to N/mm².
-        Sg = 8.0 * x * (Rt + Rc - s1s1)
+        Sg = t1 * x * (Rt + Rc - s1s1)
         Sg = Sg * 0.001
 
         KuiHky(i).Hky(j).Gnk.Sgse = Sg
