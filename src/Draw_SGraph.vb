@@ -338,6 +338,7 @@ Module Draw_SGraph
             Pic_bm.DrawString(10 ^ Dtr, fntsmall, Brushes.White, Gx1 - slen * 10 * fntsmall.Size / 15 - 1, Gy1 - 20 * fntsmall.Size / 15 - 2)
             Dtr = Dtr + 1.0
         Loop
+        fntsmall.Dispose()
 
     End Sub
 
