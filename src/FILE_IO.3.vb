@@ -15,10 +15,11 @@ Partial Module FILE_IO
         Dim wkstr As String
 
         Try
-            ' The second argument False opens the file for overwrite. An existing file is
-            ' truncated as soon as the writer opens, before any data is written. Shift-JIS is
+            ' The second argument False opens the file for overwrite. The data goes to a work
+            ' file beside the target, which takes the target's place only after every line is
+            ' written. Shift-JIS is
             ' needed because the labels hold Japanese text, including half-width katakana.
-            Using strm As New StreamWriter(SaveFileName, False, System.Text.Encoding.GetEncoding("Shift-JIS"))
+            Using strm As New StreamWriter(SaveFileName & ".tmp", False, System.Text.Encoding.GetEncoding("Shift-JIS"))
                 ' The version value is the very first line, ahead of every section header.
                 wkstr = SYS_VER_NUM
                 F_WriteLine(strm, wkstr, SID)
@@ -702,6 +703,11 @@ Partial Module FILE_IO
                 ' Closing here flushes and releases the file before the copy and the title change.
                 ' The Using block's later Dispose on the closed writer has no further effect.
                 strm.Close()
+                If File.Exists(SaveFileName) Then
+                    File.Replace(SaveFileName & ".tmp", SaveFileName, Nothing)
+                Else
+                    File.Move(SaveFileName & ".tmp", SaveFileName)
+                End If
                 ' This line is reached only when every write above succeeded, since an exception
                 ' jumps straight to Catch.
                 CWs.Copy(Include.Eltenia)
@@ -719,10 +725,11 @@ Partial Module FILE_IO
             End Using
 
         Catch ex As Exception
-            ' Any exception from opening or writing ends up here and the sub returns normally. The
-            ' copy, the stored path, the title and Dirty stay as they were, and the file holds
-            ' only the lines written before the failure.
+            ' Any exception from opening or writing ends up here and the user is told. The
+            ' copy, the stored path, the title and Dirty stay as they were, and the existing
+            ' file keeps its previous contents.
             i = 1
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub

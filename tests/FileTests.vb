@@ -57,6 +57,11 @@ Public Class FileTests
             Assert.Equal(8, Cmb_wv(2))
             SaveFileAs(Tmp & "ft2.ws3", 1)
             Assert.Equal(System.IO.File.ReadAllBytes(Tmp & "ft1.ws3"), System.IO.File.ReadAllBytes(Tmp & "ft2.ws3"))
+            Ui.StartAutoClose()                                     ' 途中で書けなくなった保存は元のファイルを残して知らせる
+            Eltenia.spc.np = PLMAX2 + 2
+            SaveFileAs(Tmp & "ft1.ws3", 1)
+            Assert.Equal(System.IO.File.ReadAllBytes(Tmp & "ft2.ws3"), System.IO.File.ReadAllBytes(Tmp & "ft1.ws3"))
+            Assert.Single(Ui.Captions)
         Finally
             Global.VELNONIA.My.MyProject.Forms.frmMain = Nothing
         End Try
