@@ -192,7 +192,7 @@ Partial Module FILE_IO
     Public Sub Read_B_KS_Data(ByVal StrFileName As String, ByVal sw As Integer)
         Dim i, j, k, nClc, ncol As Integer
         Dim field_str As String
-        ' Any error ends the read silently. Values read before the error stay in Eltenia, and the rest
+        ' Any error ends the read and is passed to the caller. Values read before the error stay in Eltenia, and the rest
         ' keep their old contents.
         Try
             Using oSr As New StreamReader(StrFileName, System.Text.Encoding.GetEncoding("Shift-JIS"))
@@ -338,7 +338,7 @@ Partial Module FILE_IO
             End Using
 
         Catch ex As Exception
-            i = 1
+            Throw
         End Try
 
     End Sub
