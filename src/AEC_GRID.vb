@@ -748,7 +748,7 @@ Public Class AEC_GRID
                     Dim GyoCheck As Integer = 0
                     For i As Integer = 0 To Me.ColumnCount - 1
                         If TypeOf Me.Columns(i) IsNot DataGridViewImageColumn Then
-                            If Me.Rows(e.RowIndex - 1).Cells(i).Value <> "" Then GyoCheck += 1
+                            If Convert.ToString(Me.Rows(e.RowIndex - 1).Cells(i).Value) <> "" Then GyoCheck += 1
                         End If
                     Next
                     If GyoCheck = 0 Then Exit Sub
@@ -790,7 +790,7 @@ Public Class AEC_GRID
             HelpLabel.Text = HelpMsgTxt(Me.CurrentCell.ColumnIndex)
         End If
 
-        ' With EnterFlg on, a cell becomes read-only when every cell of the row above is empty, so
+        ' With EnterFlg on, a cell becomes read-only when every non-image cell of the row above is empty, so
         ' rows are filled from the top down. Row 0 is never locked this way.
         If (EnterFlg = True) Then
             'Enter処理選択の場合、コメント、金額、訂正Enable可能
@@ -806,7 +806,7 @@ Public Class AEC_GRID
 
                     k = 0
                     For j = 0 To Me.ColumnCount - 1
-                        If Me.Rows(l - 1).Cells(j).Value <> "" Then
+                        If TypeOf Me.Columns(j) IsNot DataGridViewImageColumn AndAlso Convert.ToString(Me.Rows(l - 1).Cells(j).Value) <> "" Then
                             k = k + 1
                         End If
                     Next
@@ -830,7 +830,7 @@ Public Class AEC_GRID
     ''' </summary>
     Private Sub AEC_GRID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If MenuFlg = True Then
-            If e.KeyCode = Keys.Delete Then
+            If e.KeyCode = Keys.Delete AndAlso KeyCmdDelFlg Then
                 Call Call_Grid_Data_Del()
             ElseIf e.KeyCode = Keys.C And e.Control Then
                 Call Call_Grid_Data_Cpy()
@@ -1128,7 +1128,7 @@ Public Class AEC_GRID
             If TypeOf Me.Columns(j) IsNot DataGridViewImageColumn Then
                 ' A checkbox cell holds a Boolean, so it is matched as "True" or "False". Blank
                 ' and Nothing both match "".
-                If Me(j, vRow).Value = Nothing Then
+                If Me(j, vRow).Value Is Nothing Then
                     Moji = ""
                 ElseIf TypeOf Me(j, vRow).Value Is Boolean Then
                     Moji = Me(j, vRow).Value.ToString
@@ -1277,7 +1277,7 @@ Public Class AEC_GRID
         For j = 0 To Me.ColumnCount - 1
 
             If TypeOf Me.Columns(j) IsNot DataGridViewImageColumn Then
-                If Me(j, vRow).Value = Nothing Then
+                If Me(j, vRow).Value Is Nothing Then
                     Moji = ""
                 ElseIf TypeOf Me(j, vRow).Value Is Boolean Then
                     Moji = Me(j, vRow).Value.ToString
@@ -1428,7 +1428,9 @@ Public Class AEC_GRID
         Next
 
         For j = 0 To Me.ColumnCount - 1
-            If Me(j, vRow).Value = Nothing Then
+            If TypeOf Me.Columns(j) Is DataGridViewImageColumn Then
+                Moji = CStr(ImgValue(vRow, j))
+            ElseIf Me(j, vRow).Value Is Nothing Then
                 Moji = ""
             ElseIf TypeOf Me(j, vRow).Value Is Boolean Then
                 Moji = Me(j, vRow).Value.ToString
@@ -1467,7 +1469,7 @@ Public Class AEC_GRID
         If ChkCount < Gyo_Nmax Then
             ''CheckOnある。
             For j = 0 To Me.ColumnCount - 1
-                If Me.Rows(vRow).Cells(CheckRow(j)).Visible = True And Me.Rows(vRow).Cells(CheckRow(j)).Value = False And Edit(j) = False Then
+                If TypeOf Me.Columns(j) Is DataGridViewCheckBoxColumn AndAlso Me.Rows(vRow).Cells(j).Visible = True And Me.Rows(vRow).Cells(j).Value = False And Edit(j) = False Then
                     Me.Rows(vRow).Cells(j).ReadOnly = False         '読み取り専用プロパティの解除
                     Me.Rows(vRow).Cells(j).Style.SelectionForeColor = Selected_FrColor
                     If TypeOf Me.Columns(j) Is DataGridViewCheckBoxColumn Then '読み取り専用プロパティ解除時の処理
@@ -1594,7 +1596,7 @@ Public Class AEC_GRID
         ImgCount = 0
         For a = 0 To nCheck - 1
             If Me.Rows(vRow).Cells(CheckRow(a)).Visible = True Then
-                If (ImgValue(vRow, a) = True) Then
+                If (ImgValue(vRow, CheckRow(a)) = True) Then
                     ImgCount += 1
                 End If
             End If
@@ -1861,7 +1863,7 @@ Public Class AEC_GRID
                 Next
                 ReDim Preserve vSA(GyoCount - 2)
                 GyoCount = vSA.Length
-                i = k
+                i = i - 1
             Else
                 k = i
             End If
@@ -2198,7 +2200,7 @@ Public Class AEC_GRID
                 Dim GyoCheck As Integer = 0
                 For i As Integer = 0 To Me.ColumnCount - 1
                     If TypeOf Me.Columns(i) IsNot DataGridViewImageColumn Then
-                        If Me.Rows(e.RowIndex - 1).Cells(i).Value <> "" Then GyoCheck += 1
+                        If Convert.ToString(Me.Rows(e.RowIndex - 1).Cells(i).Value) <> "" Then GyoCheck += 1
                     End If
                 Next
                 If GyoCheck = 0 Then Exit Sub
