@@ -67,8 +67,9 @@ Module Gaibu_Input
                 kk = gsr.ReadLine()
                 ct = Val(Mid(kk, 1, 10))
                 ' Fixed at 51 slots (0 to 50). Reading more series in total throws and is
-                ' swallowed, so Hk_Num is never set.
+                ' swallowed, so Hk_Num stays 0 to match the cleared array.
                 ReDim Eltenia.kus.Hk_Kui(50)
+                Eltenia.kus.Hk_Num = 0
                 For i = 0 To ct - 1
                     kk = gsr.ReadLine()
                     j = Val(Mid(kk, 1, 10))
@@ -106,7 +107,7 @@ Module Gaibu_Input
                     ctr += j
                 Next
                 gsr.Close()
-                ' Set only when the whole file has been read.
+                ' Set to the full count only when the whole file has been read.
                 Eltenia.kus.Hk_Num = ctr
             End Using
         Catch ex As Exception
