@@ -63,6 +63,7 @@ Module Marume
         c = 10 ^ kt
         Value = Value * c
 
+        Value = Value + 1 / (10 ^ (14 - Int(Log10(Value))))
         Value = Fix(Value)
 
         Value = Value / c
