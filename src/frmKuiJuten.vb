@@ -237,6 +237,18 @@ Public Class frmKuiJuten
     Me.Close()
   End Sub
 
+  Private Sub frmKuiJuten_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+    If Pic_bm IsNot Nothing Then
+      Pic_bm.Dispose()
+      Pic_bm = Nothing
+    End If
+    If Pic_gm IsNot Nothing AndAlso Pic_gm.Image IsNot Nothing Then
+      Dim img As Image = Pic_gm.Image
+      Pic_gm.Image = Nothing
+      img.Dispose()
+    End If
+  End Sub
+
   ''' <summary>
   ''' Only grouped piles draw from the checkbox; otherwise the grid drives the preview.
   ''' </summary>
