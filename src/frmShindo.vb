@@ -524,8 +524,8 @@ Public Class frmShindo
     ' 
     Private Function ReadFile_spc(ByVal OpenFileName As String)
         Dim i As Integer
-        ' Reset first so a missing file leaves an empty spectrum. A read that fails partway leaves
-        ' np at the header count.
+        ' Reset first so a missing file leaves an empty spectrum. A read that fails partway also
+        ' leaves an empty spectrum.
         gzh.np = 0
         Try
             Using SR As New StreamReader(OpenFileName, Encoding.GetEncoding("Shift-JIS"))
@@ -560,6 +560,11 @@ Public Class frmShindo
             End Using
         Catch ex As Exception
             i = 1
+            gzh.np = 0
+            gln.nl = -1
+            gzh_np = 0
+            MsgBox(OpenFileName & "ファイルが正常に開けません")
+            Return -1
         End Try
         Return 0
     End Function
@@ -590,17 +595,17 @@ Public Class frmShindo
                 Dim Buffer As String
                 '
                 '/********************/
-                '   sw=0のとき データ数は2
+                '   sw=0のとき データ数は2（k_n = 1 のときは1）
                 '   sw=1のとき 1行目からデータ数を読み込む
                 '/********************/
                 If sw = 0 Then
-                    ' Old format: np is always 2, but only one record is read when k_n = 1.
+                    ' Old format: one record is read when k_n = 1, otherwise two.
                     If Eltenia.kjk.k_n = 1 Then
                         lp = 0
                     Else
                         lp = 1
                     End If
-                    cBlg.np = 2
+                    cBlg.np = lp + 1
                 Else
                     Buffer = SR.ReadLine()
                     cBlg.np = Val(Buffer)
@@ -793,9 +798,9 @@ fin1:
         '   ELTENIA_STTLE
         Call GetFilePath(WorkFileName, ELTENIA_SPath, ELTENIA_STTLE)
         With OpenFileDialog1
-            ' FilterIndex is 1-based. Index 1 passes 1 to OpneFile_wav; every other entry passes
-            ' 0. When sw is not 0 the dialog is not shown, so the index from its last use applies.
-            If .FilterIndex = 1 Then
+            ' FilterIndex is 1-based. Index 3 (WAVE_ANS) passes 1 to OpneFile_wav; every other entry
+            ' passes 0. When sw is not 0 the dialog is not shown, so the index from its last use applies.
+            If .FilterIndex = 3 Then
                 Return OpneFile_wav(1, WorkFileName)
             Else
                 Return OpneFile_wav(0, WorkFileName)
@@ -942,7 +947,7 @@ fin1:
 
     Private Sub Pic_gm_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Pic_gm.MouseMove
         If Mse_sw <> 1 Then Exit Sub                        '   拡大・縮小のため領域指定モードOFF
-        If Mse_xb = e.X And Mse_kx And Mse_yb = e.Y Then Exit Sub
+        If Mse_xb = e.X And Mse_yb = e.Y Then Exit Sub
         Mse_xb = e.X
         Mse_yb = e.Y
         Pic_gm.Invalidate()                                '   再描画されるようにする

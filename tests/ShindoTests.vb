@@ -39,15 +39,15 @@ Public Class ShindoTests
         Global.VELNONIA.My.MyProject.Forms.frmMain = Nothing
     End Sub
 
-    ' 周期 Tw (s) の減衰する正弦波 20 s。Flip = False: 地震波形簡易フォーマット (見出し 1 行, gal)
-    ' Flip = True: FLIP 用 (「データ数,」で 17～21 桁目が 1 の行, 見出し 1 行, 13～24 桁目に m/s2)
-    Private Function Wave(ByVal Tw As Double, ByVal Flip As Boolean) As String
+    ' 周期 Tw (s) の減衰する正弦波 20 s。Ans = False: 地震波形簡易フォーマット (見出し 1 行, gal)
+    ' Ans = True: WAVE_ANS (「データ数,」で 17～21 桁目が 1 の行, 見出し 1 行, 13～24 桁目に m/s2)
+    Private Function Wave(ByVal Tw As Double, ByVal Ans As Boolean) As String
         Dim p As String = IO.Path.Combine(ELTENIA_PATH, "test_wave.txt")
         Dim s As New List(Of String)
-        If Flip Then s.AddRange({"2000,".PadRight(16) & "    1", "header"}) Else s.Add("wave")
+        If Ans Then s.AddRange({"2000,".PadRight(16) & "    1", "header"}) Else s.Add("wave")
         For i As Integer = 0 To 1999
             Dim a As Double = 300 * Math.Sin(2 * Math.PI * i * 0.01 / Tw) * Math.Exp(-i * 0.01 / 5)
-            s.Add(If(Flip, Space(12) & Format(a / 100, "0.0000").PadLeft(12), Format(a, "0.000")))
+            s.Add(If(Ans, Space(12) & Format(a / 100, "0.0000").PadLeft(12), Format(a, "0.000")))
         Next
         IO.File.WriteAllLines(p, s)
         Return p
@@ -55,7 +55,7 @@ Public Class ShindoTests
 
     ' ファイル選択画面 (Mono の画面: 種類とファイル名の欄, 開くボタン) で波形ファイルと種類を選んで応答スペクトルを算定する
     Private Sub Spectrum(ByVal Tw As Double, Optional ByVal Index As Integer = 2, Optional ByVal Item As ToolStripItem = Nothing)
-        Dim p As String = Wave(Tw, Index = 1)
+        Dim p As String = Wave(Tw, Index = 3)
         Ui.BeforeAnswer = Sub(d)
                               Dim cb = d.Controls.Cast(Of Control)().Where(Function(c) c.GetType() Is GetType(ComboBox)).Cast(Of ComboBox)().ToList()
                               cb(0).SelectedIndex = Index - 1
@@ -89,7 +89,7 @@ Public Class ShindoTests
         Assert.Equal(100, gzh.np)
         Dim Simple As Double = gzh.Gal(50)
         Assert.True(F.Btn_gm01.Enabled)
-        Spectrum(0.5, 1, F.MenuItem_Cal_Spc)                        ' 計算メニューから. FLIP 用の波形は m/s2 (×100 gal)
+        Spectrum(0.5, 3, F.MenuItem_Cal_Spc)                        ' 計算メニューから. WAVE_ANS の波形は m/s2 (×100 gal)
         Assert.Equal(100.0, cBlg.max_Ag)
         Assert.Equal(100, gzh.np)
         Assert.InRange(gzh.Gal(50), Simple * 0.999, Simple * 1.001)
