@@ -811,6 +811,13 @@ fin1:
     '   フォーム読込時の処理
     '-------------------------------------
     '
+    ' *破棄のときはグラフの絵を解放
+    '
+    Private Sub frmShindo_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Disposed
+        Pic_bm.Dispose()
+        If Pic_gm.Image IsNot Nothing Then Pic_gm.Image.Dispose()
+    End Sub
+    '
     ' *アクティブになったときの処理
     '
     Private Sub frmShindo_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
