@@ -1,4 +1,4 @@
-'   設計データの読込み。SaveFileAs (FILE_IO.3.vb) が書いた順に 1 行ずつ、同じ桁位置で読む
+'   設計データの読込み。SaveFileAs (FILE_IO.SaveFileAs.vb) が書いた順に 1 行ずつ、同じ桁位置で読む
 Partial Module FILE_IO
 
     Private rSr As System.IO.StreamReader       ' 読込中のファイル
