@@ -166,7 +166,6 @@ Partial Module FILE_IO
 
             End Using
         Catch ex As Exception
-            Dim errMsg As Integer = 1
             Exit Sub
         End Try
 

@@ -728,7 +728,6 @@ Partial Module FILE_IO
             ' Any exception from opening or writing ends up here and the user is told. The
             ' copy, the stored path, the title and Dirty stay as they were, and the existing
             ' file keeps its previous contents.
-            i = 1
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 

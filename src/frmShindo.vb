@@ -559,7 +559,6 @@ Public Class frmShindo
 
             End Using
         Catch ex As Exception
-            i = 1
             gzh.np = 0
             gln.nl = -1
             gzh_np = 0
