@@ -105,11 +105,11 @@ Partial Public Class frmRslt
             Else
                 a = .Osgt(n) : b = .Osgba(n)
             End If
-            Dsp_Hantei(a + 0.000001 <= b, "≦＞", Lbl_Ork0, Lbl_Ork1, Lbl_Ork2, Fm(a), Fm(b))
+            Dsp_Hantei(a + 0.000001 <= b, "≦＞", Lbl_Ork0, Lbl_Ork1, Lbl_Ork2, Fmt3(a), Fmt3(b))
 
             '変位量 (khi > 0 のケースのみ照査)
             a = Math.Abs(.heni(n))
-            Dsp_Hantei(a + 0.000001 <= .khi, "≦＞", Lbl_Hni0, Lbl_Hni1, Lbl_Hni2, Fm(a), Fm(.khi))
+            Dsp_Hantei(a + 0.000001 <= .khi, "≦＞", Lbl_Hni0, Lbl_Hni1, Lbl_Hni2, Fmt3(a), Fmt3(.khi))
             Lbl_Hni1.Visible = .khi > 0
             Lbl_Hni2.Visible = .khi > 0
             If .khi <= 0 Then Lbl_Hni0.ForeColor = Color.Black
@@ -117,11 +117,11 @@ Partial Public Class frmRslt
             '支持力  Ra (Sra) ≧ R (Snn)
             Lbl_Joken01.Text = If(.Sijsw(n) = 0, "押し込み", "引抜き")
             Dsp_Hantei(.Snn(n) + 0.000001 <= .Sra(n), "≧＜", Lbl_Sji0, Lbl_Sji1, Lbl_Sji2,
-                       "Ra = " & Fm(.Sra(n)), "R = " & Fm(.Snn(n)))
+                       "Ra = " & Fmt3(.Sra(n)), "R = " & Fmt3(.Snn(n)))
 
             '溶接 上部 Sff ≦ Sru, 下部 Srt ≦ Sww
-            Dsp_Hantei(.Sff(n) + 0.000001 <= .Sru(n), "≦＞", Lbl_ysc(0, 0), Lbl_ysc(0, 1), Lbl_ysc(0, 2), Fm(.Sff(n)), Fm(.Sru(n)))
-            Dsp_Hantei(.Srt(n) + 0.000001 <= .Sww(n), "≦＞", Lbl_ysc(1, 0), Lbl_ysc(1, 1), Lbl_ysc(1, 2), Fm(.Srt(n)), Fm(.Sww(n)))
+            Dsp_Hantei(.Sff(n) + 0.000001 <= .Sru(n), "≦＞", Lbl_ysc(0, 0), Lbl_ysc(0, 1), Lbl_ysc(0, 2), Fmt3(.Sff(n)), Fmt3(.Sru(n)))
+            Dsp_Hantei(.Srt(n) + 0.000001 <= .Sww(n), "≦＞", Lbl_ysc(1, 0), Lbl_ysc(1, 1), Lbl_ysc(1, 2), Fmt3(.Srt(n)), Fmt3(.Sww(n)))
         End With
     End Sub
 
@@ -139,27 +139,27 @@ Partial Public Class frmRslt
                 '押し込み力 (j_sw = 1: σcv と τv, 他: τvt のみ)
                 Dsp_Sen(Lin_KTk00, .ksw(n, 0) <> 0 And .j_sw(n) = 1, Lbl_KTk00, Lbl_KTk01, Lbl_KTk02)
                 Dsp_Hantei(.sigcv(n) + 0.000001 <= .sigca(n), "≧＜", Lbl_KTk00, Lbl_KTk01, Lbl_KTk02,
-                           "σca = " & Fm(.sigca(n)), "σcv = " & Fm(.sigcv(n)))
+                           "σca = " & Fmt3(.sigca(n)), "σcv = " & Fmt3(.sigcv(n)))
                 Dsp_Sen(Lin_KTk03, .ksw(n, 0) <> 0, Lbl_KTk03, Lbl_KTk04, Lbl_KTk05)
                 If .j_sw(n) = 1 Then
                     Dsp_Hantei(.tauv(n) + 0.000001 <= .taua(n), "≧＜", Lbl_KTk03, Lbl_KTk04, Lbl_KTk05,
-                               "τa = " & Fm(.taua(n)), "τv = " & Fm(.tauv(n)))
+                               "τa = " & Fmt3(.taua(n)), "τv = " & Fmt3(.tauv(n)))
                 Else
                     Dsp_Hantei(.tauvt(n) + 0.000001 <= .tauat(n), "≧＜", Lbl_KTk03, Lbl_KTk04, Lbl_KTk05,
-                               "τa = " & Fm(.tauat(n)), "τv = " & Fm(.tauvt(n)))
+                               "τa = " & Fmt3(.tauat(n)), "τv = " & Fmt3(.tauvt(n)))
                 End If
                 '押込み力／引抜き力 L = la ≦ lz,  曲げモーメント L = lb ≦ lz
                 Dsp_Sen(Lin_KTk04, .ksw(n, 1) <> 0, Lbl_KTk13, Lbl_KTk14, Lbl_KTk15)
-                Dsp_Hantei(.la(n) + 0.000001 <= .lz(n), "≦＞", Lbl_KTk13, Lbl_KTk14, Lbl_KTk15, Fm(.la(n)), Fm(.lz(n)))
+                Dsp_Hantei(.la(n) + 0.000001 <= .lz(n), "≦＞", Lbl_KTk13, Lbl_KTk14, Lbl_KTk15, Fmt3(.la(n)), Fmt3(.lz(n)))
                 Dsp_Sen(Lin_KTk05, .ksw(n, 2) <> 0, Lbl_KTk18, Lbl_KTk19, Lbl_KTk20)
-                Dsp_Hantei(.lb(n) + 0.000001 <= .lz(n), "≦＞", Lbl_KTk18, Lbl_KTk19, Lbl_KTk20, Fm(.lb(n)), Fm(.lz(n)))
+                Dsp_Hantei(.lb(n) + 0.000001 <= .lz(n), "≦＞", Lbl_KTk18, Lbl_KTk19, Lbl_KTk20, Fmt3(.lb(n)), Fmt3(.lz(n)))
                 '水平力及びモーメント (j_sw = 1 のみ)
                 Dsp_Sen(Lin_KTk01, .ksw(n, 3) <> 0 And .j_sw(n) = 1, Lbl_KTk06, Lbl_KTk07, Lbl_KTk08)
                 Dsp_Hantei(.sigch(n) + 0.000001 <= .sigca(n), "≧＜", Lbl_KTk06, Lbl_KTk07, Lbl_KTk08,
-                           "σca = " & Fm(.sigca(n)), "σch = " & Fm(.sigch(n)))
+                           "σca = " & Fmt3(.sigca(n)), "σch = " & Fmt3(.sigch(n)))
                 Dsp_Sen(Lin_KTk02, .ksw(n, 3) <> 0 And .j_sw(n) = 1, Lbl_KTk09, Lbl_KTk10, Lbl_KTk11)
                 Dsp_Hantei(.tauh(n) + 0.000001 <= .taua(n), "≧＜", Lbl_KTk09, Lbl_KTk10, Lbl_KTk11,
-                           "τa = " & Fm(.taua(n)), "τh = " & Fm(.tauh(n)))
+                           "τa = " & Fmt3(.taua(n)), "τh = " & Fmt3(.tauh(n)))
             End With
         Else
             'KTg は 2 ケース (0:波圧作用時, 1:地震時; Set_Cmb_CWg と同じ呼び方)
@@ -186,7 +186,7 @@ Partial Public Class frmRslt
                 End If
                 For j = 0 To 4
                     Dsp_Sen(lin(j), .ksw(n, j) <> 0, lbl(ia(j)), lbl(ia(j) + 1), lbl(ic(j)))
-                    Dsp_Hantei(v(j) + 0.000001 <= w(j), "≦＞", lbl(ia(j)), lbl(ia(j) + 1), lbl(ic(j)), Fm(v(j)), Fm(w(j)))
+                    Dsp_Hantei(v(j) + 0.000001 <= w(j), "≦＞", lbl(ia(j)), lbl(ia(j) + 1), lbl(ic(j)), Fmt3(v(j)), Fmt3(w(j)))
                 Next
             End With
         End If
@@ -201,8 +201,8 @@ Partial Public Class frmRslt
             Lin_Fsmn00.Visible = (.f_sw = 0)          '検討なし
             Pnl_Fsm0.Visible = (.f_sw <> 0)
             Pnl_Fsm1.Visible = (.f_sw <> 0)
-            Dsp_Hantei(.ra + 0.000001 <= .uhn0, "≦＞", Lbl_fsm0, Lbl_fsm1, Lbl_fsm2, "Ra = " & Fm(.ra), Fm(.uhn0))
-            Dsp_Hantei(.ra + 0.000001 <= .uhn1, "≦＞", Lbl_fsm3, Lbl_fsm4, Lbl_fsm5, "Ra = " & Fm(.ra), Fm(.uhn1))
+            Dsp_Hantei(.ra + 0.000001 <= .uhn0, "≦＞", Lbl_fsm0, Lbl_fsm1, Lbl_fsm2, "Ra = " & Fmt3(.ra), Fmt3(.uhn0))
+            Dsp_Hantei(.ra + 0.000001 <= .uhn1, "≦＞", Lbl_fsm3, Lbl_fsm4, Lbl_fsm5, "Ra = " & Fmt3(.ra), Fmt3(.uhn1))
         End With
     End Sub
 
@@ -235,7 +235,7 @@ Partial Public Class frmRslt
         b.Visible = sw
     End Sub
 
-    Private Function Fm(ByVal v As Double) As String
+    Private Function Fmt3(ByVal v As Double) As String
         Return Format(v, "#0.000")
     End Function
 
