@@ -17,8 +17,7 @@ Partial Module FILE_IO
         Try
             ' The second argument False opens the file for overwrite. The data goes to a work
             ' file beside the target, which takes the target's place only after every line is
-            ' written. Shift-JIS is
-            ' needed because the labels hold Japanese text, including half-width katakana.
+            ' written. Shift-JIS is needed because the labels hold Japanese text, including half-width katakana.
             Using strm As New StreamWriter(SaveFileName & ".tmp", False, System.Text.Encoding.GetEncoding("Shift-JIS"))
                 ' The version value is the very first line, ahead of every section header.
                 wkstr = SYS_VER_NUM
