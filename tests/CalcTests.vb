@@ -128,6 +128,11 @@ Public Class CalcTests
                  Assert.True(Val(r.Lbl_c_Ork0.Text) > 0 And Val(r.Lbl_c_Ork3.Text) > 0)
                  Assert.Equal("48", r.Lbl_c_Std5.Text.Trim())         ' 下部 4 段 × 12 本
              End Sub)
+        With Cal_Hky.KuiHky(0)                                      ' φ22 は表の 22 mm の行 (fck 17.7 で kd = 114)
+            Cal_Hky.HkyKhn.fck = 17.7 : .Std_jk = 22 : .Std_tk = 100
+            .Set_Std_Kyd_kyy()
+            Assert.Equal(114.0, .Std_kd, 6)
+        End With
     End Sub
 
     <Fact>
