@@ -766,13 +766,14 @@ Public Class AEC_GRID
                 ' A limit of 0 means no limit, so 0 itself can never be a bound. A value past a
                 ' limit is replaced by it: a maximum of 100 turns "150" into "100.000". Writing
                 ' the cell raises this event again, and the second pass finds the value at the
-                ' bound and stops. Text that Val reads as 0 is raised to a positive minimum.
+                ' bound and stops. Text that Val reads as 0 is raised to a positive minimum; an
+                ' emptied cell stays empty.
                 If (Not Cell_MAX_Value = 0) Then
                     If (Cell_MAX_Value < Val(Me.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)) Then
                         Me.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Format(Cell_MAX_Value, "######0.000")
                     End If
                 End If
-                If (Not Cell_MIN_Value = 0) Then
+                If (Not Cell_MIN_Value = 0) And Convert.ToString(Me.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) <> "" Then
                     If (Cell_MIN_Value > Val(Me.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)) Then
                         Me.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Format(Cell_MIN_Value, "######0.000")
                     End If

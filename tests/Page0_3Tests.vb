@@ -104,6 +104,10 @@ Public Class Page0_3Tests
             f.ChkElteniaData()
             Chk_Data(1)
             Assert.NotEqual("上部工構成点と原点位置が一致しません", ErMsgMoji)
+
+            f.Grid_Jbk.AEC_Cell_MIN_Value = 1                       ' 正の最小値があっても空けたセルは空のまま
+            f.Grid_Jbk.Rows(2).Cells(1).Value = ""
+            Assert.Equal("", CStr(f.Grid_Jbk.Rows(2).Cells(1).Value))
         Finally
             Finish()
         End Try
